@@ -1,0 +1,175 @@
+''' <summary>
+''' Moves the label choices between this dialog and My.Settings. Load fills every control through
+''' LoadLabelSettings; Apply and Preview / Print copy them back through SaveLabelSettings. The Set
+''' button runs SetPreset, which only overwrites the dimension boxes, font size and perimeter margin
+''' on screen. Nothing reaches My.Settings until Apply or Preview / Print is clicked, so Cancel
+''' discards every edit made since the last Apply.
+''' </summary>
+Public Class frmPrintLabels
+
+    Private Sub frmPrintLabels_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        LoadLabelSettings()
+    End Sub
+
+    Private Sub cmdSetLabelPreset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSetLabelPreset.Click
+        SetPreset()
+    End Sub
+
+    ''' <summary>
+    ''' The designer gives this button DialogResult.OK, so the dialog also closes with OK. Saving
+    ''' first means My.Settings already holds the new values once the form is gone.
+    ''' </summary>
+    Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
+        SaveLabelSettings()
+        Me.Dispose()
+    End Sub
+
+    Private Sub cmdApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdApply.Click
+        SaveLabelSettings()
+    End Sub
+
+    ''' <summary>
+    ''' The designer gives this button DialogResult.Cancel. Nothing is saved here, so edits not yet
+    ''' applied are lost.
+    ''' </summary>
+    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+        Me.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' rbStyleBarcode shares GroupBox3 with this button, so choosing the barcode style unchecks
+    ''' Custom and hides the line and font choices.
+    ''' </summary>
+    Private Sub rbStyleCustom_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbStyleCustom.CheckedChanged
+        panelCustomStyle.Visible = rbStyleCustom.Checked
+    End Sub
+
+    ''' <summary>
+    ''' Setting Checked raises CheckedChanged only when the value changes. When the saved value is
+    ''' False, the box stays at its unchecked default and no event fires, so the next lines set the
+    ''' panel's visibility directly. A saved LabelTypeIndex outside -1 to 3 makes the SelectedIndex
+    ''' assignment throw.
+    ''' </summary>
+    Private Sub LoadLabelSettings()
+        cbLabelType.SelectedIndex = My.Settings.LabelTypeIndex
+        rbStyleCustom.Checked = My.Settings.LabelStyleCustom
+        panelCustomStyle.Visible = rbStyleCustom.Checked
+        ' These boxes are DropDownList, so a stored string selects an entry only when it matches
+        ' one of the item texts, such as "Title".
+        cbLine1.Text = My.Settings.LabelLine1Field
+        cbLine2.Text = My.Settings.LabelLine2Field
+        cbLine3.Text = My.Settings.LabelLine3Field
+        cbLine4.Text = My.Settings.LabelLine4Field
+        cbFontSize.Text = My.Settings.LabelFontSize.ToString
+        cbPerimeterMargin.Text = My.Settings.LabelPerimeterMargin.ToString
+        txtPageHeight.Text = My.Settings.LabelsPageHeight.ToString
+        txtPageWidth.Text = My.Settings.LabelsPageWidth.ToString
+        txtMarginTop.Text = My.Settings.LabelsTopMargin.ToString
+        txtMarginBottom.Text = My.Settings.LabelsBottomMargin.ToString
+        txtMarginLeft.Text = My.Settings.LabelsLeftMargin.ToString
+        txtMarginRight.Text = My.Settings.LabelsRightMargin.ToString
+        txtHeight.Text = My.Settings.LabelHeight.ToString
+        txtWidth.Text = My.Settings.LabelWidth.ToString
+        txtColumns.Text = My.Settings.LabelsAcrossPage.ToString
+        txtRowGap.Text = My.Settings.LabelsGapBetweenRows.ToString
+        txtColumnGap.Text = My.Settings.LabelsGapBetweenColumns.ToString
+    End Sub
+
+    ''' <summary>
+    ''' Each text is converted with the current culture. An empty or non-numeric box makes CSng,
+    ''' CDbl or CInt throw partway through, after the earlier settings have already been assigned.
+    ''' CInt rounds, so "3.6" is stored as 4. If no preset is chosen, LabelTypeIndex is stored as
+    ''' -1.
+    ''' </summary>
+    Private Sub SaveLabelSettings()
+        My.Settings.LabelTypeIndex = cbLabelType.SelectedIndex
+        My.Settings.LabelStyleCustom = rbStyleCustom.Checked
+        My.Settings.LabelLine1Field = cbLine1.Text
+        My.Settings.LabelLine2Field = cbLine2.Text
+        My.Settings.LabelLine3Field = cbLine3.Text
+        My.Settings.LabelLine4Field = cbLine4.Text
+        My.Settings.LabelFontSize = CSng(cbFontSize.Text)
+        My.Settings.LabelPerimeterMargin = CSng(cbPerimeterMargin.Text)
+        My.Settings.LabelsPageHeight = CDbl(txtPageHeight.Text)
+        My.Settings.LabelsPageWidth = CDbl(txtPageWidth.Text)
+        My.Settings.LabelsTopMargin = CDbl(txtMarginTop.Text)
+        My.Settings.LabelsBottomMargin = CDbl(txtMarginBottom.Text)
+        My.Settings.LabelsLeftMargin = CDbl(txtMarginLeft.Text)
+        My.Settings.LabelsRightMargin = CDbl(txtMarginRight.Text)
+        My.Settings.LabelHeight = CDbl(txtHeight.Text)
+        My.Settings.LabelWidth = CDbl(txtWidth.Text)
+        My.Settings.LabelsAcrossPage = CInt(txtColumns.Text)
+        My.Settings.LabelsGapBetweenRows = CDbl(txtRowGap.Text)
+        My.Settings.LabelsGapBetweenColumns = CDbl(txtColumnGap.Text)
+    End Sub
+
+    ''' <summary>
+    ''' The case numbers follow the order of the cbLabelType items, and an index of -1 changes
+    ''' nothing. The line fields and the label style are left as they are.
+    ''' </summary>
+    Private Sub SetPreset()
+        Select Case cbLabelType.SelectedIndex
+            ' The widths fill the sheet exactly: 0.1875 + 3 × 2.625 + 2 × 0.125 + 0.1875 = 8.5.
+            ' The height leaves 11 − 0.5 − 0.5 = 10 inches, which is ten rows of 1-inch labels.
+            Case 0
+                txtPageHeight.Text = "11"
+                txtPageWidth.Text = "8.5"
+                txtMarginTop.Text = "0.5"
+                txtMarginBottom.Text = "0.5"
+                txtMarginLeft.Text = "0.1875"
+                txtMarginRight.Text = "0.1875"
+                txtHeight.Text = "1"
+                txtWidth.Text = "2.625"
+                txtColumns.Text = "3"
+                txtRowGap.Text = "0"
+                txtColumnGap.Text = "0.125"
+                cbFontSize.Text = "10"
+                cbPerimeterMargin.Text = "0.1"
+            Case 1
+                txtPageHeight.Text = "11"
+                txtPageWidth.Text = "8.5"
+                txtMarginTop.Text = "0.5"
+                txtMarginBottom.Text = "0.5"
+                txtMarginLeft.Text = "0.5"
+                txtMarginRight.Text = "0.5"
+                txtHeight.Text = "1"
+                txtWidth.Text = "4"
+                txtColumns.Text = "2"
+                txtRowGap.Text = "0"
+                txtColumnGap.Text = "0"
+                cbFontSize.Text = "10"
+                cbPerimeterMargin.Text = "0.1"
+            ' 11 − 2 × 0.833 = 9.334 inches, which holds seven rows of 1.3333-inch labels.
+            Case 2
+                txtPageHeight.Text = "11"
+                txtPageWidth.Text = "8.5"
+                txtMarginTop.Text = "0.833"
+                txtMarginBottom.Text = "0.833"
+                txtMarginLeft.Text = "0.5"
+                txtMarginRight.Text = "0.5"
+                txtHeight.Text = "1.3333"
+                txtWidth.Text = "4"
+                txtColumns.Text = "2"
+                txtRowGap.Text = "0"
+                txtColumnGap.Text = "0"
+                cbFontSize.Text = "10"
+                cbPerimeterMargin.Text = "0.1"
+            ' 11 − 0.5 − 0.5 = 10 inches, which holds five rows of 2-inch labels.
+            Case 3
+                txtPageHeight.Text = "11"
+                txtPageWidth.Text = "8.5"
+                txtMarginTop.Text = "0.5"
+                txtMarginBottom.Text = "0.5"
+                txtMarginLeft.Text = "0.5"
+                txtMarginRight.Text = "0.5"
+                txtHeight.Text = "2"
+                txtWidth.Text = "4"
+                txtColumns.Text = "2"
+                txtRowGap.Text = "0"
+                txtColumnGap.Text = "0"
+                cbFontSize.Text = "10"
+                cbPerimeterMargin.Text = "0.1"
+        End Select
+    End Sub
+
+End Class
