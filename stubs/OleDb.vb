@@ -47,17 +47,14 @@ Namespace OleDb
 
         ''' <summary>
         ''' The file path SQLite can open. SQLite does not go through Mono's path mapping, so a
-        ''' path written with backslashes is turned to forward slashes when that names the file
-        ''' (or, for a file still to be written, its folder) and the path as written does not.
+        ''' path written with backslashes is turned to forward slashes unless only the path as
+        ''' written names an existing file.
         ''' </summary>
         Friend Shared Function FilePath(ByVal Path As String) As String
             If Path.IndexOf("\"c) < 0 OrElse System.IO.Path.DirectorySeparatorChar = "\"c Then Return Path
             Dim Mapped As String = Path.Replace("\"c, "/"c)
-            If File.Exists(Mapped) Then Return Mapped
-            If File.Exists(Path) Then Return Path
-            Dim Folder As String = System.IO.Path.GetDirectoryName(Mapped)
-            If Folder = "" OrElse Directory.Exists(Folder) Then Return Mapped
-            Return Path
+            If Not File.Exists(Mapped) AndAlso File.Exists(Path) Then Return Path
+            Return Mapped
         End Function
 
         ''' <summary>
@@ -75,6 +72,7 @@ Namespace OleDb
         Friend Shared Function Open(ByVal Path As String) As SqliteConnection
             Dim Builder As New SqliteConnectionStringBuilder
             Builder.DataSource = Path
+            Builder.FailIfMissing = True
             Dim Connection As New SqliteConnection(Builder.ConnectionString)
             Connection.Open()
             Return Connection
