@@ -131,7 +131,7 @@ Namespace DataDynamics.ActiveReports
         Public Property WordWrap As Boolean = True
         Public Property MultiLine As Boolean = True
         ''' <summary>The value last shown, before formatting.</summary>
-        Public Property Value As Object
+        Friend Property Value As Object
     End Class
 
     ''' <summary>A line from (X1, Y1) to (X2, Y2); Left and Width move and stretch it.</summary>
@@ -143,7 +143,6 @@ Namespace DataDynamics.ActiveReports
         Public Property X2 As Single
         Public Property Y2 As Single
         Public Property LineWeight As Single = 1.0F
-        Public Property LineColor As Color = Color.Black
 
         Public Overrides Property Location As PointF
             Get
@@ -186,7 +185,6 @@ Namespace DataDynamics.ActiveReports
         Public Property Name As String
         Public Property Height As Single
         Public Property CanShrink As Boolean
-        Public Property Visible As Boolean = True
         Public Property BackColor As Color = Color.Transparent
         Public ReadOnly Property Controls As New ControlCollection
 
@@ -316,7 +314,14 @@ Namespace DataDynamics.ActiveReports
         Public ReadOnly Property Fields As New FieldCollection
         ''' <summary>Width of the printable area that the sections span.</summary>
         Public Property PrintWidth As Single = 6.5F
-        Public Property Document As New Global.DataDynamics.ActiveReports.Document.Document
+        Private mDocument As New Global.DataDynamics.ActiveReports.Document.Document
+
+        ''' <summary>The pages of the last Run.</summary>
+        Public ReadOnly Property Document As Global.DataDynamics.ActiveReports.Document.Document
+            Get
+                Return mDocument
+            End Get
+        End Property
 
         Private mCancelled As Boolean
         Private mMeasure As Graphics
@@ -340,7 +345,7 @@ Namespace DataDynamics.ActiveReports
         Public Sub Run()
             mCancelled = False
             Fields.Clear()
-            Document = New Global.DataDynamics.ActiveReports.Document.Document
+            mDocument = New Global.DataDynamics.ActiveReports.Document.Document
 
             RaiseEvent ReportStart(Me, EventArgs.Empty)
             RaiseEvent DataInitialize(Me, EventArgs.Empty)
@@ -399,7 +404,7 @@ Namespace DataDynamics.ActiveReports
 
         Private Function FindSection(ByVal t As Type) As Section
             For Each s As Section In Sections
-                If s.GetType() Is t AndAlso s.Visible Then Return s
+                If s.GetType() Is t Then Return s
             Next
             Return Nothing
         End Function
@@ -438,7 +443,7 @@ Namespace DataDynamics.ActiveReports
                 Dim h As Single = Prepare(pf, heights)
                 Draw(pf, mLeft, mPageH - mBottom - mFooterH, PrintWidth, h, heights)
             End If
-            Document.Pages.Add(mPage)
+            mDocument.Pages.Add(mPage)
         End Sub
 
         Private Sub FinishRow()
@@ -527,7 +532,7 @@ Namespace DataDynamics.ActiveReports
                 If Not c.Visible Then Continue For
                 If TypeOf c Is Line Then
                     Dim ln As Line = DirectCast(c, Line)
-                    mPage.Items.Add(New Global.DataDynamics.ActiveReports.Document.LineItem(New PointF(x + ln.X1, y + ln.Y1), New PointF(x + ln.X2, y + ln.Y2), ln.LineWeight, ln.LineColor))
+                    mPage.Items.Add(New Global.DataDynamics.ActiveReports.Document.LineItem(New PointF(x + ln.X1, y + ln.Y1), New PointF(x + ln.X2, y + ln.Y2), ln.LineWeight, Color.Black))
                 ElseIf TypeOf c Is TextControl Then
                     Dim tc As TextControl = DirectCast(c, TextControl)
                     If tc.Text <> "" AndAlso heights(i) > 0 Then
