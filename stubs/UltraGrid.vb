@@ -267,15 +267,20 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Sub ChangeSelection(ByVal rows As IEnumerable(Of UltraGridRow), ByVal [select] As Boolean)
             EnsureMap()
             Dim before As New List(Of UltraGridRow)(selectedList)
+            Dim have As New HashSet(Of UltraGridRow)(selectedList)
             If rows Is Nothing Then
                 selectedList.Clear()
             Else
                 For Each r As UltraGridRow In rows
                     If Not [select] Then
-                        selectedList.Remove(r)
-                    ElseIf Not selectedList.Contains(r) AndAlso rowMap.ContainsKey(r.DataRow) Then
-                        If Not MultiSelect Then selectedList.Clear()
+                        If have.Remove(r) Then selectedList.Remove(r)
+                    ElseIf Not have.Contains(r) AndAlso rowMap.ContainsKey(r.DataRow) Then
+                        If Not MultiSelect Then
+                            selectedList.Clear()
+                            have.Clear()
+                        End If
                         selectedList.Add(r)
+                        have.Add(r)
                     End If
                 Next
             End If
@@ -301,8 +306,9 @@ Namespace Infragistics.Win.UltraWinGrid
                 End If
             Next
             Dim pickedSet As New HashSet(Of UltraGridRow)(picked)
+            Dim had As New HashSet(Of UltraGridRow)(selectedList)
             Dim result As List(Of UltraGridRow) = selectedList.Where(Function(r) pickedSet.Contains(r)).ToList()
-            result.AddRange(picked.Where(Function(r) Not result.Contains(r)))
+            result.AddRange(picked.Where(Function(r) Not had.Contains(r)))
             If result.SequenceEqual(selectedList) Then
                 ' Nothing taken (rows that left the view, or a grid without row selection): the
                 ' grid is set back to show the selection as it is.
@@ -368,7 +374,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Protected Overrides Sub OnCellValueNeeded(ByVal e As DataGridViewCellValueEventArgs)
             MyBase.OnCellValueNeeded(e)
-            If e.RowIndex >= shownRows.Length Then Return
+            If e.RowIndex < 0 OrElse e.RowIndex >= shownRows.Length Then Return
             Dim dr As DataRow = shownRows(e.RowIndex)
             Dim key As String = MyBase.Columns(e.ColumnIndex).Name
             If (dr.RowState And (DataRowState.Deleted Or DataRowState.Detached)) = 0 AndAlso dr.Table.Columns.Contains(key) Then e.Value = dr(key)
@@ -380,66 +386,39 @@ Namespace Infragistics.Win.UltraWinGrid
             If Not syncing AndAlso userAction = 0 Then RequestSync()
         End Sub
 
-        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
-            If e.Button <> MouseButtons.Left Then
-                MyBase.OnMouseDown(e)
-                Return
-            End If
+        ''' <summary>
+        ''' Runs a mouse (left button) or key action of the user, then takes the selection it made.
+        ''' </summary>
+        Private Sub AsUser(ByVal action As Action)
             userAction += 1
             Try
-                MyBase.OnMouseDown(e)
+                action()
             Finally
                 userAction -= 1
             End Try
             TakeUserSelection()
+        End Sub
+
+        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+            If e.Button = MouseButtons.Left Then AsUser(Sub() MyBase.OnMouseDown(e)) Else MyBase.OnMouseDown(e)
         End Sub
 
         Protected Overrides Sub OnMouseMove(ByVal e As MouseEventArgs)
-            If e.Button <> MouseButtons.Left Then
-                MyBase.OnMouseMove(e)
-                Return
-            End If
-            userAction += 1
-            Try
-                MyBase.OnMouseMove(e)
-            Finally
-                userAction -= 1
-            End Try
-            TakeUserSelection()
+            If e.Button = MouseButtons.Left Then AsUser(Sub() MyBase.OnMouseMove(e)) Else MyBase.OnMouseMove(e)
         End Sub
 
         Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
-            If e.Button <> MouseButtons.Left Then
-                MyBase.OnMouseUp(e)
-                Return
-            End If
-            userAction += 1
-            Try
-                MyBase.OnMouseUp(e)
-            Finally
-                userAction -= 1
-            End Try
-            TakeUserSelection()
+            If e.Button = MouseButtons.Left Then AsUser(Sub() MyBase.OnMouseUp(e)) Else MyBase.OnMouseUp(e)
         End Sub
 
         Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
-            userAction += 1
-            Try
-                MyBase.OnKeyDown(e)
-            Finally
-                userAction -= 1
-            End Try
-            TakeUserSelection()
+            AsUser(Sub() MyBase.OnKeyDown(e))
         End Sub
 
         Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
-            userAction += 1
-            Try
-                ProcessDialogKey = MyBase.ProcessDialogKey(keyData)
-            Finally
-                userAction -= 1
-            End Try
-            TakeUserSelection()
+            Dim handled As Boolean
+            AsUser(Sub() handled = MyBase.ProcessDialogKey(keyData))
+            Return handled
         End Function
 
         ''' <summary>
