@@ -120,6 +120,8 @@ Namespace Infragistics.Win.UltraWinGrid
         ' The rows as shown, by display index.
         Private shownRows As DataRow() = {}
         Private updateLevel, userAction As Integer
+        ' Row where the left button went down, -1 when not on a row.
+        Private dragFrom As Integer = -1
         Private syncPending, syncPosted, syncing, rebuildRows As Boolean
 
         Public Sub New()
@@ -166,10 +168,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return _source
             End Get
             Set(ByVal value As Object)
-                If View IsNot Nothing Then
-                    RemoveHandler View.ListChanged, AddressOf View_ListChanged
-                    If ownView Then View.Dispose()
-                End If
+                ReleaseView()
                 _source = value
                 ownView = TypeOf value Is DataTable
                 View = If(ownView, New DataView(DirectCast(value, DataTable)), TryCast(value, DataView))
@@ -188,6 +187,17 @@ Namespace Infragistics.Win.UltraWinGrid
                 SyncVisual()
             End Set
         End Property
+
+        Private Sub ReleaseView()
+            If View Is Nothing Then Return
+            RemoveHandler View.ListChanged, AddressOf View_ListChanged
+            If ownView Then View.Dispose()
+        End Sub
+
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing Then ReleaseView()
+            MyBase.Dispose(disposing)
+        End Sub
 
         Public Sub BeginUpdate()
             updateLevel += 1
@@ -333,7 +343,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Private Sub PostedSync()
             syncPosted = False
-            If syncPending AndAlso updateLevel = 0 Then SyncVisual()
+            If syncPending AndAlso updateLevel = 0 AndAlso Not IsDisposed Then SyncVisual()
         End Sub
 
         ''' <summary>
@@ -400,11 +410,29 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+            Dim hit As HitTestInfo = HitTest(e.X, e.Y)
+            dragFrom = If(hit.Type = DataGridViewHitTestType.Cell, hit.RowIndex, -1)
             If e.Button = MouseButtons.Left Then AsUser(Sub() MyBase.OnMouseDown(e)) Else MyBase.OnMouseDown(e)
         End Sub
 
+        ''' <summary>
+        ''' Dragging from a row over others selects that run of rows (Mono's grid does not do this
+        ''' itself).
+        ''' </summary>
         Protected Overrides Sub OnMouseMove(ByVal e As MouseEventArgs)
-            If e.Button = MouseButtons.Left Then AsUser(Sub() MyBase.OnMouseMove(e)) Else MyBase.OnMouseMove(e)
+            If e.Button <> MouseButtons.Left Then
+                MyBase.OnMouseMove(e)
+                Return
+            End If
+            AsUser(Sub()
+                       MyBase.OnMouseMove(e)
+                       Dim overRow As Integer = HitTest(e.X, e.Y).RowIndex
+                       If Not MultiSelect OrElse dragFrom < 0 OrElse overRow < 0 OrElse overRow = dragFrom Then Return
+                       ClearSelection()
+                       For i As Integer = Math.Min(dragFrom, overRow) To Math.Max(dragFrom, overRow)
+                           MyBase.Rows(i).Selected = True
+                       Next
+                   End Sub)
         End Sub
 
         Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
