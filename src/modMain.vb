@@ -47,6 +47,7 @@ Module modMain
             ' The startup library sits inside this data folder, which is also where BackupLibrary
             ' puts its backups subfolder.
             My.Settings.DataFolderPath = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\" & "Absolute Media Library Data"
+            My.Computer.FileSystem.CreateDirectory(My.Settings.DataFolderPath)
             ' Column defaults are written before Save, so a single save persists everything.
             SetGridDefaults()
             My.Settings.Save()
