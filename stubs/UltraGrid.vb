@@ -1109,6 +1109,10 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend ReadOnly DataRow As DataRow
 
         Public ReadOnly Property Cells As CellsCollection
+        ''' <summary>
+        ''' Keys of the cells given an empty value while they held none (DBNull).
+        ''' </summary>
+        Friend ReadOnly EmptiedCells As New HashSet(Of String)
 
         Friend Sub New(ByVal grid As UltraGrid, ByVal dataRow As DataRow)
             Me.grid = grid
@@ -1146,37 +1150,48 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Default Public ReadOnly Property Item(ByVal key As String) As GridCell
             Get
-                Return New GridCell(row.DataRow, grid.DisplayLayout.Bands(0).Columns(key).Key)
+                Return New GridCell(row, grid.DisplayLayout.Bands(0).Columns(key).Key)
             End Get
         End Property
 
         Default Public ReadOnly Property Item(ByVal index As Integer) As GridCell
             Get
-                Return New GridCell(row.DataRow, grid.DisplayLayout.Bands(0).Columns(index).Key)
+                Return New GridCell(row, grid.DisplayLayout.Bands(0).Columns(index).Key)
             End Get
         End Property
     End Class
 
     ''' <summary>
     ''' One cell. Its value is read from and written to the bound DataRow; an empty text written
-    ''' to a column that is not text stores no value (DBNull).
+    ''' to a column that is not text stores no value (DBNull). An empty value written to a cell
+    ''' that holds no value leaves the DataRow untouched (still DBNull, not modified), as a grid
+    ''' that keeps empty cells null does, and the cell reads as empty text while it stays so.
     ''' </summary>
     Public Class GridCell
+        Private ReadOnly row As UltraGridRow
         Private ReadOnly dataRow As DataRow
         Private ReadOnly key As String
 
-        Friend Sub New(ByVal dataRow As DataRow, ByVal key As String)
-            Me.dataRow = dataRow
+        Friend Sub New(ByVal row As UltraGridRow, ByVal key As String)
+            Me.row = row
+            Me.dataRow = row.DataRow
             Me.key = key
         End Sub
 
         Public Property Value As Object
             Get
-                Return If(dataRow.Table.Columns.Contains(key), dataRow(key), Nothing)
+                If Not dataRow.Table.Columns.Contains(key) Then Return Nothing
+                If IsDBNull(dataRow(key)) AndAlso row.EmptiedCells.Contains(key) Then Return ""
+                Return dataRow(key)
             End Get
             Set(ByVal value As Object)
                 Dim dc As DataColumn = dataRow.Table.Columns(key)
-                If value Is Nothing OrElse (dc.DataType IsNot GetType(String) AndAlso TypeOf value Is String AndAlso CStr(value) = "") Then value = DBNull.Value
+                Dim empty As Boolean = value Is Nothing OrElse (TypeOf value Is String AndAlso CStr(value) = "")
+                If empty AndAlso IsDBNull(dataRow(dc)) Then
+                    row.EmptiedCells.Add(key)
+                    Return
+                End If
+                If value Is Nothing OrElse (empty AndAlso dc.DataType IsNot GetType(String)) Then value = DBNull.Value
                 dataRow(dc) = value
             End Set
         End Property
