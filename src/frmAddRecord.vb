@@ -16,6 +16,7 @@ Public Class frmAddRecord
     ''' </summary>
     Private Sub cmdAddClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddClose.Click
         If AddRecord() Then
+            Me.Close() 'closing first ends the dialog, so the windows it disabled are enabled again
             Me.Dispose()
         End If
     End Sub
@@ -29,6 +30,7 @@ Public Class frmAddRecord
         AddRecord()
     End Sub
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+        Me.Close() 'closing first ends the dialog, so the windows it disabled are enabled again
         Me.Dispose()
     End Sub
     ''' <summary>
