@@ -21,7 +21,7 @@ Public Class frmPrintLabels
     ''' </summary>
     Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
         SaveLabelSettings()
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub cmdApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdApply.Click
@@ -33,7 +33,7 @@ Public Class frmPrintLabels
     ''' applied are lost.
     ''' </summary>
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     ''' <summary>

@@ -23,11 +23,11 @@ Public Class frmPrintList
         My.Settings.PLNumberOfColumns = CInt(Val(cbColumnQty.Text))
         ' CSng throws on empty text when no font size is selected.
         My.Settings.PLFontSize = CSng(cbFontSize.Text)
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         LSD.PassObject = ""
-        Me.Dispose()
+        Me.Close()
     End Sub
 End Class
