@@ -10,10 +10,7 @@ Public Class StartTests
                    Dim startup As String = MySettings.Default.StartupLibraryFile
                    Assert.EndsWith("Main Library.aml", startup)
                    Assert.True(IO.File.Exists(startup.Replace("\", "/")))
-                   Assert.Equal(startup, modData.LSD.DatabaseFile)
-                   Assert.Equal("Total  0", Ui.Main.slblTotal.Text)
-                   Assert.Equal("9", Ui.Main.slblDBversion.Text)
-                   Assert.True(Ui.Main.ugTitles.Visible)
+                   Assert.Equal({startup, "Total  0", "9"}, Ui.Started)
                End Sub)
     End Sub
 

@@ -14,6 +14,8 @@ Friend Module Ui
     Private UiThread As Thread
     ''' <summary>Texts of the message boxes answered since the last Run began.</summary>
     Friend Messages As New List(Of String)
+    ''' <summary>The library open right after the start, and the status bar's Total and version then.</summary>
+    Friend Started() As String
 
     ''' <summary>Runs the steps on the UI thread and waits for them (at most a minute).</summary>
     Friend Sub Run(ByVal steps As Action)
@@ -37,6 +39,8 @@ Friend Module Ui
                          If Not MyProject.Forms.frmMain.Visible Then
                              CommandLine()
                              MyProject.Forms.frmMain.Show()
+                             Pump()
+                             Started = New String() {modData.LSD.DatabaseFile, Main.slblTotal.Text, Main.slblDBversion.Text}
                          End If
                          Pump()
                          steps()
