@@ -1,0 +1,224 @@
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>
+''' Jobs 15, 16, 20 and 21: the media type and category lists, changing one field of the
+''' selected records, and the XML exports.
+''' </summary>
+Public Class CatalogTests
+    Implements IDisposable
+
+    ''' <summary>
+    ''' After each test the startup library is open again, as a start leaves it: tests of other
+    ''' classes (the start test) may run after these.
+    ''' </summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ui.Run(Sub() Ui.OpenLibrary(Absolute_Media_Library.My.MySettings.Default.StartupLibraryFile))
+    End Sub
+
+    ''' <summary>Adds a record to the open library and saves it (set-up, not the job under test).</summary>
+    Private Shared Sub AddRecord(ByVal title As String, ByVal catalogNumber As String, ByVal mediaType As String, ByVal category As String)
+        LSD.dsMain.Main.AddMainRow(Now, title, "", category, mediaType, catalogNumber, Today, 1, 0, "", 0, "", "", DBNull.Value, DBNull.Value, 0, "")
+        LSD.SaveData()
+    End Sub
+
+    ''' <summary>Answers the next InputBox of that title with the text, then OK.</summary>
+    Private Shared Sub OnInput(ByVal title As String, ByVal text As String)
+        Ui.OnDialog(Function(f) f.Text = title,
+                    Sub(f)
+                        f.Controls.OfType(Of TextBox)().First().Text = text
+                        f.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                    End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Answers the next save dialog with the path typed into its file name box, the editable
+    ''' combo box (Ui.OnFileDialog picks the file type box when the program pre-sets a name).
+    ''' </summary>
+    Private Shared Sub OnSaveAs(ByVal path As String)
+        Ui.OnDialog(Function(f) f.GetType().Name = "DialogForm",
+                    Sub(f)
+                        f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                        f.Controls.OfType(Of Button)().First(Function(b) b.Text.Trim() = "Save").PerformClick()
+                    End Sub)
+    End Sub
+
+    Private Shared Sub SelectRow(ByVal grid As UltraGrid, ByVal key As String, ByVal value As String)
+        For Each r As UltraGridRow In grid.Rows.All
+            If CStr(r.Cells(key).Value) = value Then r.Selected = True
+        Next
+    End Sub
+
+    Private Shared Function Names(ByVal path As String, ByVal table As String) As List(Of String)
+        Return Ui.FileTable(path, table).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToList()
+    End Function
+
+    <Fact>
+    Public Sub MediaTypesAddRenameIntoRecordsAndDeleteOnlyWhenUnused()
+        Ui.Run(Sub()
+                   Dim path As String = Ui.NewLibrary()
+                   AddRecord("Alpha", "C1", "VHS", "Drama")
+                   Ui.OnDialog(Of frmCategoriesAndMediaTypes)(
+                       Sub(f)
+                           OnInput("Add Media Type", "Laserdisc")
+                           f.cmdAdd.PerformClick()
+                           SelectRow(f.ugMediaTypes, "MediaType", "VHS")
+                           OnInput("Change Media Type Name", "Video Tape")
+                           f.cmdEdit.PerformClick()
+                           Ui.OnMessage(DialogResult.OK)
+                           f.cmdDelete.PerformClick()
+                           SelectRow(f.ugMediaTypes, "MediaType", "Laserdisc")
+                           Ui.OnMessage(DialogResult.Yes)
+                           f.cmdDelete.PerformClick()
+                           f.cmdClose.PerformClick()
+                       End Sub)
+                   Ui.Click(Ui.Main, "cmdMediaAndCategories")
+
+                   Assert.Contains("in use", Ui.Messages(0))
+                   Dim types As List(Of String) = Names(path, "MediaTypes")
+                   Assert.Contains("Video Tape", types)
+                   Assert.DoesNotContain("VHS", types)
+                   Assert.DoesNotContain("Laserdisc", types)
+                   Assert.Equal("Video Tape", Ui.FileTable(path, "Main").Rows(0)("Media Type"))
+                   Assert.True(Ui.Main.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CategoryNamesStayUniqueAndARenameCarriesIntoRecords()
+        Ui.Run(Sub()
+                   Dim path As String = Ui.NewLibrary()
+                   AddRecord("Alpha", "C1", "DVD", "Drama")
+                   AddRecord("Beta", "C2", "DVD", "Comedy")
+                   Ui.OnDialog(Of frmCategoriesAndMediaTypes)(
+                       Sub(f)
+                           f.TabControl1.SelectedIndex = 1
+                           OnInput("Add Category", "drama")
+                           Ui.OnMessage(DialogResult.OK)
+                           f.cmdAdd.PerformClick()
+                           SelectRow(f.ugCategories, "Category", "Drama")
+                           OnInput("Change Category Name", "Comedy")
+                           Ui.OnMessage(DialogResult.OK)
+                           f.cmdEdit.PerformClick()
+                           OnInput("Change Category Name", "Thriller")
+                           f.cmdEdit.PerformClick()
+                           f.cmdClose.PerformClick()
+                       End Sub)
+                   Ui.Click(Ui.Main, "cmdMediaAndCategories")
+
+                   Assert.Equal({"Category exists already", "New Category name exists already"}, Ui.Messages)
+                   Dim categories As List(Of String) = Names(path, "Categories")
+                   Assert.False(categories.Any(Function(c) c.ToLower() = "drama"))
+                   Assert.Contains("Thriller", categories)
+                   Dim main As DataTable = Ui.FileTable(path, "Main")
+                   Assert.Equal({"Thriller", "Comedy"}, main.Rows.Cast(Of DataRow)().OrderBy(Function(r) r("Title")).Select(Function(r) CStr(r("Category"))))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChangeFieldDataSetsTheChosenFieldOnEverySelectedRecord()
+        Ui.Run(Sub()
+                   Dim path As String = Ui.NewLibrary()
+                   AddRecord("Alpha", "C1", "DVD", "Drama")
+                   AddRecord("Beta", "C2", "DVD", "Drama")
+                   AddRecord("Gamma", "C3", "DVD", "Drama")
+                   SelectRow(Ui.Main.ugTitles, "Catalog Number", "C1")
+                   SelectRow(Ui.Main.ugTitles, "Catalog Number", "C3")
+                   Ui.OnDialog(Of frmChangeField)(Sub(f)
+                                                      f.cbField.SelectedItem = "Location"
+                                                      f.txtText.Text = "Shelf 3"
+                                                      f.cmdOK.PerformClick()
+                                                  End Sub)
+                   Ui.OnMessage(DialogResult.Yes)
+                   Ui.Click(Ui.Main, "cmChangeFieldData")
+
+                   Dim locations = Ui.FileTable(path, "Main").Rows.Cast(Of DataRow)().ToDictionary(Function(r) CStr(r("Catalog Number")), Function(r) r("Location").ToString())
+                   Assert.Equal("Shelf 3", locations("C1"))
+                   Assert.Equal("", locations("C2"))
+                   Assert.Equal("Shelf 3", locations("C3"))
+                   Assert.True(Ui.Main.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChangeFieldDataRefusesEmptyTextAndChangesNothingOnCancelOrNo()
+        Ui.Run(Sub()
+                   Dim path As String = Ui.NewLibrary()
+                   AddRecord("Alpha", "C1", "DVD", "Drama")
+                   SelectRow(Ui.Main.ugTitles, "Catalog Number", "C1")
+                   ' empty text refused, then Cancel
+                   Ui.OnDialog(Of frmChangeField)(Sub(f)
+                                                      f.cbField.SelectedItem = "Artist"
+                                                      Ui.OnMessage(DialogResult.OK)
+                                                      f.cmdOK.PerformClick()
+                                                      f.cmdCancel.PerformClick()
+                                                  End Sub)
+                   Ui.Click(Ui.Main, "cmChangeFieldData")
+                   Assert.Equal({"Replacement text not entered."}, Ui.Messages)
+                   ' a media type chosen, then No at the confirmation
+                   Ui.OnDialog(Of frmChangeField)(Sub(f)
+                                                      f.cbField.SelectedItem = "Media Type"
+                                                      f.cbMediaTypes.Text = "Book"
+                                                      f.cmdOK.PerformClick()
+                                                  End Sub)
+                   Ui.OnMessage(DialogResult.No)
+                   Ui.Click(Ui.Main, "cmChangeFieldData")
+
+                   Assert.Equal(2, Ui.Messages.Count)
+                   Assert.Equal("DVD", Ui.FileTable(path, "Main").Rows(0)("Media Type"))
+                   Assert.Equal("DVD", LSD.dsMain.Main.Rows(0)("Media Type"))
+                   Assert.True(Ui.Main.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExportLibraryToXmlWritesEveryTableAndRefusesAnExistingFile()
+        Ui.Run(Sub()
+                   Dim path As String = Ui.NewLibrary()
+                   AddRecord("Alpha", "C1", "DVD", "Drama")
+                   Dim xml As String = IO.Path.Combine(IO.Path.GetDirectoryName(path), "library.xml")
+                   OnSaveAs(xml)
+                   Ui.OnMessage(DialogResult.OK)
+                   Ui.Click(Ui.Main, "menuExportDBtoXML")
+                   Assert.Equal({"Export Complete"}, Ui.Messages)
+
+                   Dim ds As New DataSet
+                   ds.ReadXml(xml)
+                   Assert.Equal("Alpha", ds.Tables("Main").Rows(0)("Title"))
+                   Assert.Equal(LSD.dsMain.MediaTypes.Rows.Count, ds.Tables("MediaTypes").Rows.Count)
+                   Assert.Equal(LSD.dsMain.Categories.Rows.Count, ds.Tables("Categories").Rows.Count)
+                   Assert.Equal("9", ds.Tables("Config").Rows(0)("Version"))
+
+                   Dim before As Date = IO.File.GetLastWriteTimeUtc(xml)
+                   Ui.Messages.Clear()
+                   OnSaveAs(xml)
+                   Ui.OnMessage(DialogResult.OK)
+                   Ui.Click(Ui.Main, "menuExportDBtoXML")
+                   Assert.Equal({"File exists already"}, Ui.Messages)
+                   Assert.Equal(before, IO.File.GetLastWriteTimeUtc(xml))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExportOneTableToXmlWritesThatTableOnly()
+        Ui.Run(Sub()
+                   Dim path As String = Ui.NewLibrary()
+                   AddRecord("Alpha", "C1", "DVD", "Drama")
+                   LSD.dsMain.People.AddPeopleRow("Ann Lee", "Ann", "Lee", "ann@example.org", "", "", "", "", "", "", "")
+                   LSD.dsMain.LoanHistory.AddLoanHistoryRow(Now, "C1", "LOAN", "Ann Lee")
+                   LSD.SaveData()
+                   ' each menu item is named after the table it exports
+                   For Each table As String In {"Main", "People", "LoanHistory", "MediaTypes", "Categories"}
+                       Dim xml As String = IO.Path.Combine(IO.Path.GetDirectoryName(path), table & ".xml")
+                       OnSaveAs(xml)
+                       Ui.OnMessage(DialogResult.OK)
+                       Ui.Click(Ui.Main, "menuExportXML" & table)
+                       Dim ds As New DataSet
+                       ds.ReadXml(xml)
+                       Assert.Equal({table}, ds.Tables.Cast(Of DataTable)().Select(Function(t) t.TableName))
+                       Assert.Equal(LSD.dsMain.Tables(table).Rows.Count, ds.Tables(0).Rows.Count)
+                   Next
+                   Assert.Equal(Enumerable.Repeat("Export Complete", 5), Ui.Messages)
+               End Sub)
+    End Sub
+
+End Class
