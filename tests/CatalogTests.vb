@@ -5,15 +5,6 @@ Imports Infragistics.Win.UltraWinGrid
 ''' selected records, and the XML exports.
 ''' </summary>
 Public Class CatalogTests
-    Implements IDisposable
-
-    ''' <summary>
-    ''' After each test the startup library is open again, as a start leaves it: tests of other
-    ''' classes (the start test) may run after these.
-    ''' </summary>
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Ui.Run(Sub() Ui.OpenLibrary(Absolute_Media_Library.My.MySettings.Default.StartupLibraryFile))
-    End Sub
 
     ''' <summary>Adds a record to the open library and saves it (set-up, not the job under test).</summary>
     Private Shared Sub AddRecord(ByVal title As String, ByVal catalogNumber As String, ByVal mediaType As String, ByVal category As String)
@@ -27,18 +18,6 @@ Public Class CatalogTests
                     Sub(f)
                         f.Controls.OfType(Of TextBox)().First().Text = text
                         f.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
-                    End Sub)
-    End Sub
-
-    ''' <summary>
-    ''' Answers the next save dialog with the path typed into its file name box, the editable
-    ''' combo box (Ui.OnFileDialog picks the file type box when the program pre-sets a name).
-    ''' </summary>
-    Private Shared Sub OnSaveAs(ByVal path As String)
-        Ui.OnDialog(Function(f) f.GetType().Name = "DialogForm",
-                    Sub(f)
-                        f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-                        f.Controls.OfType(Of Button)().First(Function(b) b.Text.Trim() = "Save").PerformClick()
                     End Sub)
     End Sub
 
@@ -176,7 +155,7 @@ Public Class CatalogTests
                    Dim path As String = Ui.NewLibrary()
                    AddRecord("Alpha", "C1", "DVD", "Drama")
                    Dim xml As String = IO.Path.Combine(IO.Path.GetDirectoryName(path), "library.xml")
-                   OnSaveAs(xml)
+                   Ui.OnFileDialog(xml)
                    Ui.OnMessage(DialogResult.OK)
                    Ui.Click(Ui.Main, "menuExportDBtoXML")
                    Assert.Equal({"Export Complete"}, Ui.Messages)
@@ -190,7 +169,7 @@ Public Class CatalogTests
 
                    Dim before As Date = IO.File.GetLastWriteTimeUtc(xml)
                    Ui.Messages.Clear()
-                   OnSaveAs(xml)
+                   Ui.OnFileDialog(xml)
                    Ui.OnMessage(DialogResult.OK)
                    Ui.Click(Ui.Main, "menuExportDBtoXML")
                    Assert.Equal({"File exists already"}, Ui.Messages)
@@ -209,7 +188,7 @@ Public Class CatalogTests
                    ' each menu item is named after the table it exports
                    For Each table As String In {"Main", "People", "LoanHistory", "MediaTypes", "Categories"}
                        Dim xml As String = IO.Path.Combine(IO.Path.GetDirectoryName(path), table & ".xml")
-                       OnSaveAs(xml)
+                       Ui.OnFileDialog(xml)
                        Ui.OnMessage(DialogResult.OK)
                        Ui.Click(Ui.Main, "menuExportXML" & table)
                        Dim ds As New DataSet

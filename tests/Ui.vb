@@ -125,8 +125,7 @@ Friend Module Ui
     Friend Sub OnFileDialog(ByVal path As String)
         OnDialog(Function(f) f.GetType().Name = "DialogForm",
                  Sub(f)
-                     Dim names = f.Controls.OfType(Of ComboBox)().Where(Function(c) c.GetType() Is GetType(ComboBox)).ToList()
-                     names.First(Function(c) c.Text <> "" OrElse c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                     f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
                      f.Controls.OfType(Of Button)().First(Function(b) b.Text.Trim() = "Open" OrElse b.Text.Trim() = "Save").PerformClick()
                  End Sub)
     End Sub
