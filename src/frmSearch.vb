@@ -84,15 +84,16 @@ Public Class frmSearch
             End If
 
             ' The dialog sets no DialogResult, so the caller gets its result only through
-            ' LSD.SearchFilter.
-            Me.Dispose()
+            ' LSD.SearchFilter. Close rather than Dispose: a modal form disposed under Mono
+            ' leaves the main window disabled.
+            Me.Close()
         End If
 
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         ' Cancel closes the dialog and leaves LSD.SearchFilter as it was.
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 End Class
