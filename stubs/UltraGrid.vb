@@ -122,6 +122,11 @@ Namespace Infragistics.Win.UltraWinGrid
         Private updateLevel, userAction As Integer
         ' Row where the left button went down, -1 when not on a row.
         Private dragFrom As Integer = -1
+        ' Column header where the left button went down (-1 when not on one, or on its edge, where
+        ' the grid resizes), its x, and whether it has been dragged off to move the column.
+        Private headerFrom As Integer = -1
+        Private headerX As Integer
+        Private headerMoved As Boolean
         Private syncPending, syncPosted, syncing, rebuildRows As Boolean
 
         Public Sub New()
@@ -412,6 +417,13 @@ Namespace Infragistics.Win.UltraWinGrid
         Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
             Dim hit As HitTestInfo = HitTest(e.X, e.Y)
             dragFrom = If(hit.Type = DataGridViewHitTestType.Cell, hit.RowIndex, -1)
+            headerFrom = -1
+            headerMoved = False
+            If e.Button = MouseButtons.Left AndAlso hit.Type = DataGridViewHitTestType.ColumnHeader AndAlso AllowUserToOrderColumns Then
+                Dim r As Rectangle = GetColumnDisplayRectangle(hit.ColumnIndex, False)
+                If e.X > r.Left + 4 AndAlso e.X < r.Right - 4 Then headerFrom = hit.ColumnIndex
+                headerX = e.X
+            End If
             If e.Button = MouseButtons.Left Then AsUser(Sub() MyBase.OnMouseDown(e)) Else MyBase.OnMouseDown(e)
         End Sub
 
@@ -424,6 +436,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 MyBase.OnMouseMove(e)
                 Return
             End If
+            If headerFrom >= 0 AndAlso Math.Abs(e.X - headerX) > SystemInformation.DragSize.Width Then headerMoved = True
             AsUser(Sub()
                        MyBase.OnMouseMove(e)
                        Dim overRow As Integer = HitTest(e.X, e.Y).RowIndex
@@ -435,8 +448,19 @@ Namespace Infragistics.Win.UltraWinGrid
                    End Sub)
         End Sub
 
+        ''' <summary>
+        ''' A column header dragged and let go over another header moves its column to that
+        ''' header's place (Mono's grid does not do this itself); the header is not clicked then.
+        ''' </summary>
         Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
             If e.Button = MouseButtons.Left Then AsUser(Sub() MyBase.OnMouseUp(e)) Else MyBase.OnMouseUp(e)
+            If e.Button <> MouseButtons.Left OrElse Not headerMoved Then Return
+            Dim moved As UltraGridColumn = _layout.Bands(0).Columns.Find(MyBase.Columns(headerFrom).Name)
+            Dim over As Integer = HitTest(e.X, ColumnHeadersHeight \ 2).ColumnIndex
+            headerFrom = -1
+            headerMoved = False
+            If over >= 0 Then moved.Header.VisiblePosition = MyBase.Columns(over).DisplayIndex
+            Invalidate()
         End Sub
 
         Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
@@ -456,7 +480,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Protected Overrides Sub OnColumnHeaderMouseClick(ByVal e As DataGridViewCellMouseEventArgs)
             MyBase.OnColumnHeaderMouseClick(e)
             Dim action As HeaderClickAction = _layout.Override.HeaderClickAction
-            If e.Button <> MouseButtons.Left OrElse action = HeaderClickAction.Default Then Return
+            If e.Button <> MouseButtons.Left OrElse action = HeaderClickAction.Default OrElse headerMoved Then Return
             Dim band As UltraGridBand = _layout.Bands(0)
             Dim col As UltraGridColumn = band.Columns.Find(MyBase.Columns(e.ColumnIndex).Name)
             Dim direction As SortIndicator = If(col.SortIndicator = SortIndicator.Ascending, SortIndicator.Descending, SortIndicator.Ascending)
