@@ -140,6 +140,7 @@ Partial Public Class frmMain
         My.Settings.cwLoanDate = Me.ugTitles.DisplayLayout.Bands(0).Columns("Loan Date").Width
         My.Settings.cwDueBackDate = Me.ugTitles.DisplayLayout.Bands(0).Columns("Due Back Date").Width
         My.Settings.cwTimesBorrowed = Me.ugTitles.DisplayLayout.Bands(0).Columns("Times Borrowed").Width
+        My.Settings.cwNotes = Me.ugTitles.DisplayLayout.Bands(0).Columns("Notes").Width
 
         '//COLUMN INDEXES
         My.Settings.ciInsertionDate = Me.ugTitles.DisplayLayout.Bands(0).Columns("Insertion Date").Header.VisiblePosition
@@ -160,6 +161,7 @@ Partial Public Class frmMain
         My.Settings.ciLoanDate = Me.ugTitles.DisplayLayout.Bands(0).Columns("Loan Date").Header.VisiblePosition
         My.Settings.ciDueBackDate = Me.ugTitles.DisplayLayout.Bands(0).Columns("Due Back Date").Header.VisiblePosition
         My.Settings.ciTimesBorrowed = Me.ugTitles.DisplayLayout.Bands(0).Columns("Times Borrowed").Header.VisiblePosition
+        My.Settings.ciNotes = Me.ugTitles.DisplayLayout.Bands(0).Columns("Notes").Header.VisiblePosition
 
         '//COLUMN VISIBLE
         My.Settings.cvInsertionDate = Not Me.ugTitles.DisplayLayout.Bands(0).Columns("Insertion Date").Hidden
@@ -180,6 +182,7 @@ Partial Public Class frmMain
         My.Settings.cvLoanDate = Not Me.ugTitles.DisplayLayout.Bands(0).Columns("Loan Date").Hidden
         My.Settings.cvDueBackDate = Not Me.ugTitles.DisplayLayout.Bands(0).Columns("Due Back Date").Hidden
         My.Settings.cvTimesBorrowed = Not Me.ugTitles.DisplayLayout.Bands(0).Columns("Times Borrowed").Hidden
+        My.Settings.cvNotes = Not Me.ugTitles.DisplayLayout.Bands(0).Columns("Notes").Hidden
 
         ' Taken from the grid-wide cell appearance override, so a font set on a single column or
         ' cell is not captured.
