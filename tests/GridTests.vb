@@ -5,15 +5,6 @@ Imports Absolute_Media_Library.modData
 ''' Search, the predefined searches, the grid's View menus and layout, and Select all (jobs 6 to 9).
 ''' </summary>
 Public Class GridTests
-    Implements IDisposable
-
-    ''' <summary>
-    ''' Each test ends with the startup library open again, as the program left it at the start
-    ''' (the start test, run in any order, looks at that).
-    ''' </summary>
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Ui.Run(Sub() Ui.OpenLibrary(MySettings.Default.StartupLibraryFile))
-    End Sub
 
     ''' <summary>
     ''' A new library holding the given items, saved and opened again, so the grid lists them as
