@@ -15,12 +15,12 @@ Module modUtils
         'Get file path from the end of the string, when it hits \, break
         'Eg. given c:\mydocs\file.txt, return c:\mydocs
         Dim Pos As Integer
-        ' Scans backward for the last backslash but stops at position 3, so a backslash in
-        ' position 1 or 2 is never found. The result keeps the trailing backslash: in
-        ' "c:\mydocs\file.txt" it sits at position 10, giving "c:\mydocs\". With none found, Pos
-        ' stays 0 and the result is empty.
+        ' Scans backward for the last backslash (or slash, the separator under Mono) but stops at
+        ' position 3, so a separator in position 1 or 2 is never found. The result keeps the
+        ' trailing separator: in "c:\mydocs\file.txt" it sits at position 10, giving "c:\mydocs\".
+        ' With none found, Pos stays 0 and the result is empty.
         For I As Integer = FilePath.Length To 3 Step -1
-            If Mid(FilePath, I, 1) = "\" Then
+            If Mid(FilePath, I, 1) = "\" Or Mid(FilePath, I, 1) = "/" Then
                 Pos = I
                 Exit For
             End If
@@ -31,12 +31,12 @@ Module modUtils
     Public Function GetFileNameFromPath(ByVal FilePath As String) As String
         Dim Pos As Integer
         For I As Integer = FilePath.Length To 3 Step -1
-            If Mid(FilePath, I, 1) = "\" Then
+            If Mid(FilePath, I, 1) = "\" Or Mid(FilePath, I, 1) = "/" Then
                 Pos = I
                 Exit For
             End If
         Next
-        ' Returns everything after the last backslash, so "c:\mydocs\file.txt" gives "file.txt".
+        ' Returns everything after the last backslash or slash, so "c:\mydocs\file.txt" gives "file.txt".
         ' With none found, Pos is 0 and the whole string comes back.
         Return Mid(FilePath, Pos + 1)
     End Function
