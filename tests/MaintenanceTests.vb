@@ -52,25 +52,13 @@ Public Class MaintenanceTests
         Return IO.Directory.GetFiles(folder)
     End Function
 
-    ''' <summary>
-    ''' Answers the next save dialog with path, typed in its file name box (the editable one: the
-    ''' file type box comes first among its boxes and holds text too).
-    ''' </summary>
-    Private Shared Sub OnSaveDialog(ByVal path As String)
-        Ui.OnDialog(Function(f) f.GetType().Name = "DialogForm",
-                    Sub(f)
-                        f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-                        f.Controls.OfType(Of Button)().First(Function(b) b.Text.Trim() = "Save").PerformClick()
-                    End Sub)
-    End Sub
-
     <Fact>
     Public Sub ExportToAccess97And2000WriteCompactedCopiesThatOpenAsTheLibrary()
         Ui.Run(Sub()
                    Dim path As String = Stocked("Export.aml")
                    For Each menu As String In {"menuExportDBtoAccess97", "menuExportDBtoAccess2000"}
                        Dim target As String = IO.Path.Combine(IO.Path.GetDirectoryName(path), menu & ".mdb")
-                       OnSaveDialog(target)
+                       Ui.OnFileDialog(target)
                        Ui.Messages.Clear()
                        Ui.OnMessage(DialogResult.OK)
                        Ui.Click(Ui.Main, menu)
@@ -119,7 +107,7 @@ Public Class MaintenanceTests
                    Dim before As String() = Rows(path)
                    Dim target As String = IO.Path.Combine(IO.Path.GetDirectoryName(path), "Taken.mdb")
                    IO.File.WriteAllText(target, "not a library")
-                   OnSaveDialog(target)
+                   Ui.OnFileDialog(target)
                    Ui.OnMessage(DialogResult.OK)
                    Ui.OnMessage(DialogResult.OK)
                    Ui.Click(Ui.Main, "menuExportDBtoAccess2000")
