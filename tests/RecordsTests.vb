@@ -23,18 +23,6 @@ Public Class RecordsTests
         Next
     End Sub
 
-    ''' <summary>
-    ''' Answers the next open file dialog: the path typed as the file name, then Open. (Ui.OnFileDialog
-    ''' can take the file type box, which shows the filter's name, for the file name box.)
-    ''' </summary>
-    Private Shared Sub OnOpenFileDialog(ByVal path As String)
-        Ui.OnDialog(Function(f) f.GetType().Name = "DialogForm",
-                    Sub(f)
-                        f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-                        f.Controls.OfType(Of Button)().First(Function(b) b.Text.Trim() = "Open").PerformClick()
-                    End Sub)
-    End Sub
-
     Private Shared Function CatalogNumbers(ByVal path As String) As String()
         Return Ui.FileTable(path, "Main").Select("", "[Catalog Number]").Select(Function(r) CStr(r("Catalog Number"))).ToArray()
     End Function
@@ -45,7 +33,7 @@ Public Class RecordsTests
                    Dim first As String = Ui.NewLibrary()
                    AddRows(1)
                    Ui.NewLibrary()
-                   OnOpenFileDialog(first)
+                   Ui.OnFileDialog(first)
                    Ui.Click(Ui.Main, "cmdOpen")
                    Assert.Equal(first, LSD.DatabaseFile)
                    Assert.Equal("Total  1", Ui.Main.slblTotal.Text)
