@@ -1159,7 +1159,8 @@ Namespace Infragistics.Win.UltraWinGrid
 
     ''' <summary>
     ''' One cell. Its value is read from and written to the bound DataRow; an empty text written
-    ''' to a column that is not text stores no value (DBNull).
+    ''' to a column that is not text stores no value (DBNull), and a text column with no value
+    ''' reads as empty text (the callers put text cells into strings), its DBNull kept.
     ''' </summary>
     Public Class GridCell
         Private ReadOnly dataRow As DataRow
@@ -1172,7 +1173,9 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Public Property Value As Object
             Get
-                Return If(dataRow.Table.Columns.Contains(key), dataRow(key), Nothing)
+                If Not dataRow.Table.Columns.Contains(key) Then Return Nothing
+                If dataRow.Table.Columns(key).DataType Is GetType(String) AndAlso IsDBNull(dataRow(key)) Then Return ""
+                Return dataRow(key)
             End Get
             Set(ByVal value As Object)
                 Dim dc As DataColumn = dataRow.Table.Columns(key)
