@@ -103,6 +103,7 @@ Public Class frmBorrowers
     ''' </summary>
     Private Sub cmdClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         'Yippee we can close down
+        Me.Close() 'closing first ends the dialog, so the windows it disabled are enabled again
         Me.Dispose()
     End Sub
 
