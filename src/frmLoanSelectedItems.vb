@@ -49,8 +49,8 @@ Public Class frmLoanSelectedItems
     End Sub
 
     Private Sub cmdLoan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLoan.Click
-        'get the borrower
-        Dim strBorrower As String = cbBorrower.AccessibilityObject.Value
+        'get the borrower (the combo's text: a typed name or the one picked)
+        Dim strBorrower As String = cbBorrower.Text
 
         'check if the borrower has been entered
         If strBorrower = "" Then
@@ -76,11 +76,13 @@ Public Class frmLoanSelectedItems
         LSD.PassBoolean = True
 
         'close the form
+        Me.Close() 'closing first ends the dialog, so the windows it disabled are enabled again
         Me.Dispose()
     End Sub
 
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         LSD.PassBoolean = False 'cancel
+        Me.Close() 'closing first ends the dialog, so the windows it disabled are enabled again
         Me.Dispose()
     End Sub
 End Class

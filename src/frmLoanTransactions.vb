@@ -45,9 +45,9 @@ Public Class frmLoanTransactions
     End Sub
 
     Private Sub cmdLoan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLoan.Click
-        ' The combo's accessible value is its displayed text, so a name typed rather than picked
-        ' is accepted and then added to People by AddBorrowerIfNotExist.
-        Dim BorrowerName As String = cbBorrower.AccessibilityObject.Value
+        ' The combo's displayed text, so a name typed rather than picked is accepted and then
+        ' added to People by AddBorrowerIfNotExist.
+        Dim BorrowerName As String = cbBorrower.Text
         If Me.lbCatalogNumbers.Items.Count = 0 Then
             MsgBox("No Catalog Numbers Entered", MsgBoxStyle.Critical, "Error")
             Exit Sub
@@ -132,6 +132,7 @@ Public Class frmLoanTransactions
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         ' Disposing closes the form and releases its controls, so this instance cannot be shown
         ' again.
+        Me.Close() 'closing first ends the dialog, so the windows it disabled are enabled again
         Me.Dispose()
     End Sub
 
