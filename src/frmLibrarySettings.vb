@@ -27,12 +27,12 @@ Public Class frmLibrarySettings
         LSD.dsMain.Config.Rows(0)("UseSecurity") = cbUseSecurity.Checked
 
         LSD.SaveData()
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub cbUseSecurity_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbUseSecurity.CheckedChanged

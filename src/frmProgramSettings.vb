@@ -72,11 +72,11 @@ Public Class frmProgramSettings
     My.Settings.PageMarginLeft = CSng(Val(txtPageMarginLeft.Text))
     My.Settings.PageMarginRight = CSng(Val(txtPageMarginRight.Text))
     My.Settings.Save()
-    Me.Dispose()
+    Me.Close()
   End Sub
 
   Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
-    ' The form is disposed with no settings written, so every edit is discarded.
-    Me.Dispose()
+    ' The form closes with no settings written, so every edit is discarded.
+    Me.Close()
   End Sub
 End Class
