@@ -1802,7 +1802,7 @@ Partial Class frmMain
         Me.KeyPreview = True
         Me.MinimumSize = New System.Drawing.Size(750, 430)
         Me.Name = "frmMain"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "Absolute Media Library"
         Me.ToolStrip1.ResumeLayout(False)
         Me.ToolStrip1.PerformLayout()
