@@ -152,7 +152,14 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmdHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHelp.Click
-        System.Diagnostics.Process.Start(Application.StartupPath & "\help\index.htm")
+        Dim page As String = IO.Path.Combine(Application.StartupPath, "help", "index.htm")
+        ' Mono on Linux opens no document through Process.Start (it fails with Access denied), so
+        ' there the page is handed to xdg-open, which shows it in the user's browser.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            System.Diagnostics.Process.Start("xdg-open", """" & page & """")
+        Else
+            System.Diagnostics.Process.Start(page)
+        End If
     End Sub
 
     Private Sub cmdAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAbout.Click
