@@ -16,8 +16,7 @@ Public Class frmAddRecord
     ''' </summary>
     Private Sub cmdAddClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddClose.Click
         If AddRecord() Then
-            Me.Close() 'closing first ends the dialog, so the windows it disabled are enabled again
-            Me.Dispose()
+            Me.Close()
         End If
     End Sub
     Private Sub cmdAddContinue_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddContinue.Click
@@ -30,8 +29,7 @@ Public Class frmAddRecord
         AddRecord()
     End Sub
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
-        Me.Close() 'closing first ends the dialog, so the windows it disabled are enabled again
-        Me.Dispose()
+        Me.Close()
     End Sub
     ''' <summary>
     ''' Checks run in order (trial limit, required fields, unique catalog number) and any failure

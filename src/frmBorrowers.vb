@@ -98,13 +98,12 @@ Public Class frmBorrowers
     End Sub
 
     ''' <summary>
-    ''' Disposing the form closes it and releases the grids and other components through the
-    ''' designer's Dispose override.
+    ''' Closing the form ends the dialog; under Mono a modal form disposed instead leaves the main
+    ''' window disabled.
     ''' </summary>
     Private Sub cmdClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         'Yippee we can close down
-        Me.Close() 'closing first ends the dialog, so the windows it disabled are enabled again
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub ugBorrowers_AfterColRegionScroll(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.ColScrollRegionEventArgs) Handles ugBorrowers.AfterColRegionScroll

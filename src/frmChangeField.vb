@@ -94,17 +94,14 @@ Public Class frmChangeField
                 ' Object.
                 LSD.PassObject = dtpDate.Value
         End Select
-        ' Disposing closes the dialog; the caller reads the LSD values afterwards. A dialog
-        ' disposed with no DialogResult leaves its owner disabled under Mono, hence the result.
-        DialogResult = Windows.Forms.DialogResult.OK
-        Dispose()
+        ' Closing ends the dialog; the caller reads the LSD values afterwards.
+        Close()
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         ' Set string to null
         LSD.PassString = ""
-        DialogResult = Windows.Forms.DialogResult.Cancel
-        Dispose()
+        Close()
     End Sub
 
     ''' <summary>

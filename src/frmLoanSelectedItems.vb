@@ -3,7 +3,7 @@
 ''' box to a view of the People table sorted by display name, and KeyPreview routes Enter and Escape
 ''' to the loan and cancel handlers. Loan checks both values, adds an unknown borrower, and leaves
 ''' the date, name and a True flag in LSD's Pass fields, while cancel leaves the flag False. Both
-''' paths dispose the form.
+''' paths close the form.
 ''' </summary>
 Public Class frmLoanSelectedItems
 
@@ -76,13 +76,11 @@ Public Class frmLoanSelectedItems
         LSD.PassBoolean = True
 
         'close the form
-        Me.Close() 'closing first ends the dialog, so the windows it disabled are enabled again
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         LSD.PassBoolean = False 'cancel
-        Me.Close() 'closing first ends the dialog, so the windows it disabled are enabled again
-        Me.Dispose()
+        Me.Close()
     End Sub
 End Class

@@ -132,8 +132,7 @@ Public Class frmLoanTransactions
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         ' Disposing closes the form and releases its controls, so this instance cannot be shown
         ' again.
-        Me.Close() 'closing first ends the dialog, so the windows it disabled are enabled again
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 End Class

@@ -186,11 +186,11 @@ Namespace OleDb
         End Sub
 
         Public Function Fill(ByVal DataSet As DataSet, ByVal SrcTable As String) As Integer
-            Return Connection.Use(Function() Adapter(False).Fill(DataSet, SrcTable))
+            Return Connection.Use(Function() Release(Adapter(False).Fill(DataSet, SrcTable)))
         End Function
 
         Public Function Fill(ByVal DataTable As DataTable) As Integer
-            Return Connection.Use(Function() Adapter(False).Fill(DataTable))
+            Return Connection.Use(Function() Release(Adapter(False).Fill(DataTable)))
         End Function
 
         ''' <summary>
@@ -205,9 +205,21 @@ Namespace OleDb
                                               Return Sqlite.Update(DataSet, SrcTable)
                                           Finally
                                               Transaction.Commit()
+                                              Release(0)
                                           End Try
                                       End Using
                                   End Function)
+        End Function
+
+        ''' <summary>
+        ''' Disposes the adapter's commands before the connection closes: a SQLite statement left to
+        ''' the finalizer after its connection is closed crashes the runtime. Passes Result on.
+        ''' </summary>
+        Private Function Release(ByVal Result As Integer) As Integer
+            For Each Command As SqliteCommand In {mSqlite.SelectCommand, mSqlite.InsertCommand, mSqlite.UpdateCommand, mSqlite.DeleteCommand}
+                If Command IsNot Nothing Then Command.Dispose()
+            Next
+            Return Result
         End Function
 
         ''' <summary>
