@@ -1,5 +1,6 @@
--- Library template, structure version 7. The build runs this through the sqlite3 tool into
--- Structure7.mdb beside the program; ConvertDatabase rebuilds a library on it to go down to 7.
+-- The library templates. The build runs this through the sqlite3 tool into Structure_9.mdb and
+-- Structure7.mdb beside the program, setting each one's Config Version; CreateNewLibrary copies
+-- Structure_9.mdb to start a new library, and ConvertDatabase rebuilds a library on either.
 -- Tables and columns are the ones dsAML declares. Text columns compare without regard to case,
 -- as the Jet engine did, so grouping, joins and keys treat "DVD" and "dvd" alike.
 
@@ -65,7 +66,7 @@ CREATE TABLE Config (
     AdminPassword TEXT
 );
 
-INSERT INTO Config VALUES (7, '', '', '', datetime('now', 'localtime'), '', 0, '', '', 0, '');
+INSERT INTO Config VALUES (9, '', '', '', datetime('now', 'localtime'), '', 0, '', '', 0, '');
 
 INSERT INTO Categories VALUES ('Action'), ('Children'), ('Comedy'), ('Documentary'), ('Drama'),
     ('Fiction'), ('Music'), ('Non-Fiction'), ('Reference');
