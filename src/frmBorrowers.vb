@@ -299,8 +299,11 @@ Public Class frmBorrowers
             LSD.dsMain.People.Rows.Add(rRow)
 
             ' Leaving add mode keeps a second click on Save from trying to insert the same name
-            ' again.
+            ' again; the new row is selected, so the fields mirror it and that save updates it.
             cbNewRecord.Checked = False
+            For i As Integer = 0 To ugBorrowers.Rows.Count - 1
+                If ugBorrowers.Rows(i).Cells("Display Name").Value = txtDisplayName.Text Then ugBorrowers.Rows(i).Selected = True
+            Next
 
         Else
 

@@ -263,4 +263,24 @@ Public Class LoanTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ABorrowerJustAddedIsUpdatedByTheNextSave()
+        Ui.Run(Sub()
+                   Dim path As String = Ui.NewLibrary()
+                   Ui.OnDialog(Of frmBorrowers)(Sub(f)
+                                                    f.cmdAddRecord.PerformClick()
+                                                    f.txtDisplayName.Text = "Carol"
+                                                    f.cmdSaveRecord.PerformClick()
+                                                    f.txtPhone.Text = "555"
+                                                    f.cmdSaveRecord.PerformClick()
+                                                    f.cmdClose.PerformClick()
+                                                End Sub)
+                   Ui.Click(Ui.Main, "cmdPeople")
+
+                   Dim people As DataTable = Ui.FileTable(path, "People")
+                   Assert.Equal(1, people.Rows.Count)
+                   Assert.Equal("555", people.Rows(0)("Phone"))
+               End Sub)
+    End Sub
+
 End Class
