@@ -17,6 +17,7 @@ Public Class frmAddRecord
     Private Sub cmdAddClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddClose.Click
         If AddRecord() Then
             Me.Close()
+            Me.Dispose()
         End If
     End Sub
     Private Sub cmdAddContinue_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddContinue.Click
@@ -30,6 +31,7 @@ Public Class frmAddRecord
     End Sub
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         Me.Close()
+        Me.Dispose()
     End Sub
     ''' <summary>
     ''' Checks run in order (trial limit, required fields, unique catalog number) and any failure

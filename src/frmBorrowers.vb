@@ -98,12 +98,14 @@ Public Class frmBorrowers
     End Sub
 
     ''' <summary>
-    ''' Closing the form ends the dialog; under Mono a modal form disposed instead leaves the main
-    ''' window disabled.
+    ''' Disposing the form closes it and releases the grids and other components through the
+    ''' designer's Dispose override. It is closed first: under Mono a modal form disposed while
+    ''' open leaves the main window disabled.
     ''' </summary>
     Private Sub cmdClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         'Yippee we can close down
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub ugBorrowers_AfterColRegionScroll(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.ColScrollRegionEventArgs) Handles ugBorrowers.AfterColRegionScroll

@@ -94,14 +94,16 @@ Public Class frmChangeField
                 ' Object.
                 LSD.PassObject = dtpDate.Value
         End Select
-        ' Closing ends the dialog; the caller reads the LSD values afterwards.
+        ' Disposing closes the dialog; the caller reads the LSD values afterwards.
         Close()
+        Dispose()
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         ' Set string to null
         LSD.PassString = ""
         Close()
+        Dispose()
     End Sub
 
     ''' <summary>

@@ -28,11 +28,13 @@ Public Class frmLibrarySettings
 
         LSD.SaveData()
         Me.Close()
+        Me.Dispose()
 
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub cbUseSecurity_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbUseSecurity.CheckedChanged

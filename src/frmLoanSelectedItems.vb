@@ -3,7 +3,7 @@
 ''' box to a view of the People table sorted by display name, and KeyPreview routes Enter and Escape
 ''' to the loan and cancel handlers. Loan checks both values, adds an unknown borrower, and leaves
 ''' the date, name and a True flag in LSD's Pass fields, while cancel leaves the flag False. Both
-''' paths close the form.
+''' paths dispose the form.
 ''' </summary>
 Public Class frmLoanSelectedItems
 
@@ -77,10 +77,12 @@ Public Class frmLoanSelectedItems
 
         'close the form
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         LSD.PassBoolean = False 'cancel
         Me.Close()
+        Me.Dispose()
     End Sub
 End Class

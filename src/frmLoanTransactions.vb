@@ -133,6 +133,7 @@ Public Class frmLoanTransactions
         ' Disposing closes the form and releases its controls, so this instance cannot be shown
         ' again.
         Me.Close()
+        Me.Dispose()
     End Sub
 
 End Class

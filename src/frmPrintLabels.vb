@@ -22,6 +22,7 @@ Public Class frmPrintLabels
     Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
         SaveLabelSettings()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub cmdApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdApply.Click
@@ -34,6 +35,7 @@ Public Class frmPrintLabels
     ''' </summary>
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         Me.Close()
+        Me.Dispose()
     End Sub
 
     ''' <summary>

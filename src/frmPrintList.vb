@@ -24,10 +24,12 @@ Public Class frmPrintList
         ' CSng throws on empty text when no font size is selected.
         My.Settings.PLFontSize = CSng(cbFontSize.Text)
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         LSD.PassObject = ""
         Me.Close()
+        Me.Dispose()
     End Sub
 End Class

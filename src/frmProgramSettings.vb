@@ -73,10 +73,12 @@ Public Class frmProgramSettings
     My.Settings.PageMarginRight = CSng(Val(txtPageMarginRight.Text))
     My.Settings.Save()
     Me.Close()
+    Me.Dispose()
   End Sub
 
   Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
-    ' The form closes with no settings written, so every edit is discarded.
+    ' The form is disposed with no settings written, so every edit is discarded.
     Me.Close()
+    Me.Dispose()
   End Sub
 End Class

@@ -84,9 +84,10 @@ Public Class frmSearch
             End If
 
             ' The dialog sets no DialogResult, so the caller gets its result only through
-            ' LSD.SearchFilter. Close rather than Dispose: a modal form disposed under Mono
-            ' leaves the main window disabled.
+            ' LSD.SearchFilter. It is closed before it is disposed: under Mono a modal form
+            ' disposed while open leaves the main window disabled.
             Me.Close()
+            Me.Dispose()
         End If
 
     End Sub
@@ -94,6 +95,7 @@ Public Class frmSearch
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         ' Cancel closes the dialog and leaves LSD.SearchFilter as it was.
         Me.Close()
+        Me.Dispose()
     End Sub
 
 End Class

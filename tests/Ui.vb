@@ -16,7 +16,6 @@ Friend Module Ui
     Friend Messages As New List(Of String)
     ''' <summary>The library open right after the start, and the status bar's Total and version then.</summary>
     Friend Started() As String
-    Private ReadOnly Answered As New List(Of Form)
 
     ''' <summary>Runs the steps on the UI thread and waits for them (at most a minute).</summary>
     Friend Sub Run(ByVal steps As Action)
@@ -46,12 +45,6 @@ Friend Module Ui
                          Pump()
                          steps()
                          Pump()
-                         ' Dialogs the program closed without disposing are disposed here, while the
-                         ' window system is up, rather than by finalizers when the runner unloads.
-                         For Each f As Form In Answered
-                             If Not f.Visible Then f.Dispose()
-                         Next
-                         Answered.Clear()
                      Catch ex As Exception
                          failure = ex
                      Finally
@@ -107,7 +100,6 @@ Friend Module Ui
                                    If f.Visible AndAlso isIt(f) Then
                                        t.Stop()
                                        t.Dispose()
-                                       If f.GetType().Assembly Is GetType(frmMain).Assembly Then Answered.Add(f)
                                        answer(f)
                                        Exit For
                                    End If
