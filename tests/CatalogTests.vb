@@ -21,12 +21,6 @@ Public Class CatalogTests
                     End Sub)
     End Sub
 
-    Private Shared Sub SelectRow(ByVal grid As UltraGrid, ByVal key As String, ByVal value As String)
-        For Each r As UltraGridRow In grid.Rows.All
-            If CStr(r.Cells(key).Value) = value Then r.Selected = True
-        Next
-    End Sub
-
     Private Shared Function Names(ByVal path As String, ByVal table As String) As List(Of String)
         Return Ui.FileTable(path, table).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToList()
     End Function
@@ -40,12 +34,12 @@ Public Class CatalogTests
                        Sub(f)
                            OnInput("Add Media Type", "Laserdisc")
                            f.cmdAdd.PerformClick()
-                           SelectRow(f.ugMediaTypes, "MediaType", "VHS")
+                           Ui.SelectRows(f.ugMediaTypes, "MediaType", "VHS")
                            OnInput("Change Media Type Name", "Video Tape")
                            f.cmdEdit.PerformClick()
                            Ui.OnMessage(DialogResult.OK)
                            f.cmdDelete.PerformClick()
-                           SelectRow(f.ugMediaTypes, "MediaType", "Laserdisc")
+                           Ui.SelectRows(f.ugMediaTypes, "MediaType", "Laserdisc")
                            Ui.OnMessage(DialogResult.Yes)
                            f.cmdDelete.PerformClick()
                            f.cmdClose.PerformClick()
@@ -74,7 +68,7 @@ Public Class CatalogTests
                            OnInput("Add Category", "drama")
                            Ui.OnMessage(DialogResult.OK)
                            f.cmdAdd.PerformClick()
-                           SelectRow(f.ugCategories, "Category", "Drama")
+                           Ui.SelectRows(f.ugCategories, "Category", "Drama")
                            OnInput("Change Category Name", "Comedy")
                            Ui.OnMessage(DialogResult.OK)
                            f.cmdEdit.PerformClick()
@@ -100,8 +94,7 @@ Public Class CatalogTests
                    AddRecord("Alpha", "C1", "DVD", "Drama")
                    AddRecord("Beta", "C2", "DVD", "Drama")
                    AddRecord("Gamma", "C3", "DVD", "Drama")
-                   SelectRow(Ui.Main.ugTitles, "Catalog Number", "C1")
-                   SelectRow(Ui.Main.ugTitles, "Catalog Number", "C3")
+                   Ui.SelectRows(Ui.Main.ugTitles, "Catalog Number", "C1", "C3")
                    Ui.OnDialog(Of frmChangeField)(Sub(f)
                                                       f.cbField.SelectedItem = "Location"
                                                       f.txtText.Text = "Shelf 3"
@@ -123,7 +116,7 @@ Public Class CatalogTests
         Ui.Run(Sub()
                    Dim path As String = Ui.NewLibrary()
                    AddRecord("Alpha", "C1", "DVD", "Drama")
-                   SelectRow(Ui.Main.ugTitles, "Catalog Number", "C1")
+                   Ui.SelectRows(Ui.Main.ugTitles, "Catalog Number", "C1")
                    ' empty text refused, then Cancel
                    Ui.OnDialog(Of frmChangeField)(Sub(f)
                                                       f.cbField.SelectedItem = "Artist"

@@ -19,26 +19,6 @@ Public Class LoanTests
         LSD.SaveData()
     End Sub
 
-    Private Shared Sub SelectRows(ByVal grid As UltraGrid, ByVal key As String, ByVal ParamArray values() As String)
-        grid.Selected.Rows.Clear()
-        For i As Integer = 0 To grid.Rows.Count - 1
-            If values.Contains(CStr(grid.Rows(i).Cells(key).Value)) Then grid.Rows(i).Selected = True
-        Next
-    End Sub
-
-    ''' <summary>Answers the next message boxes in turn, each once; their texts go to Ui.Messages.</summary>
-    Private Shared Sub OnMessages(ByVal ParamArray results() As DialogResult)
-        Dim first As Integer = Ui.Messages.Count
-        For i As Integer = 0 To results.Length - 1
-            Dim n As Integer = first + i, result As DialogResult = results(i)
-            Ui.OnDialog(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.DialogResult = DialogResult.None AndAlso Ui.Messages.Count = n,
-                        Sub(f)
-                            Ui.Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
-                            f.DialogResult = result
-                        End Sub)
-        Next
-    End Sub
-
     Private Shared Function Item(ByVal path As String, ByVal catalogNumber As String) As DataRow
         Return Ui.FileTable(path, "Main").Select("[Catalog Number] = '" & catalogNumber & "'").Single()
     End Function
@@ -53,13 +33,13 @@ Public Class LoanTests
         Ui.Run(Sub()
                    Dim path As String = Ui.NewLibrary()
                    AddItems(Nothing, "L1", "L2", "L3")
-                   SelectRows(Ui.Main.ugTitles, "Catalog Number", "L1", "L2")
+                   Ui.SelectRows(Ui.Main.ugTitles, "Catalog Number", "L1", "L2")
                    Ui.OnDialog(Of frmLoanSelectedItems)(Sub(f)
                                                             f.cbBorrower.Text = "Alice"
                                                             f.dtpDueBack.Value = Today.AddDays(14)
                                                             f.cmdLoan.PerformClick()
                                                         End Sub)
-                   OnMessages(DialogResult.OK)
+                   Ui.OnMessage(DialogResult.OK)
                    Ui.Click(Ui.Main, "cmLoan")
 
                    Assert.True(Ui.Main.Enabled)
@@ -82,8 +62,8 @@ Public Class LoanTests
         Ui.Run(Sub()
                    Dim path As String = Ui.NewLibrary()
                    AddItems("Bob", "R1", "R2", "R3")
-                   SelectRows(Ui.Main.ugTitles, "Catalog Number", "R1", "R2")
-                   OnMessages(DialogResult.Yes, DialogResult.OK)
+                   Ui.SelectRows(Ui.Main.ugTitles, "Catalog Number", "R1", "R2")
+                   Ui.OnMessage(DialogResult.Yes, DialogResult.OK)
                    Ui.Click(Ui.Main, "cmReturn")
 
                    Assert.Equal({"Are you sure you want to return the selected item(s)?", "2 item(s) returned "}, Ui.Messages)
@@ -105,9 +85,9 @@ Public Class LoanTests
         Ui.Run(Sub()
                    Dim path As String = Ui.NewLibrary()
                    AddItems(Nothing, "N1")
-                   SelectRows(Ui.Main.ugTitles, "Catalog Number", "N1")
+                   Ui.SelectRows(Ui.Main.ugTitles, "Catalog Number", "N1")
                    Ui.OnDialog(Of frmLoanSelectedItems)(Sub(f)
-                                                            OnMessages(DialogResult.OK, DialogResult.OK)
+                                                            Ui.OnMessage(DialogResult.OK, DialogResult.OK)
                                                             f.cmdLoan.PerformClick()
                                                             f.cbBorrower.Text = "Alice"
                                                             f.dtpDueBack.Value = Now.AddDays(-1)
@@ -115,7 +95,7 @@ Public Class LoanTests
                                                             f.cmdClose.PerformClick()
                                                         End Sub)
                    Ui.Click(Ui.Main, "cmLoan")
-                   OnMessages(DialogResult.No)
+                   Ui.OnMessage(DialogResult.No)
                    Ui.Click(Ui.Main, "cmReturn")
 
                    Assert.True(Ui.Main.Enabled)
@@ -139,12 +119,12 @@ Public Class LoanTests
                                                            Next
                                                            f.cbBorrower.Text = "Bob"
                                                            f.dtpDueBack.Value = Today.AddDays(7)
-                                                           OnMessages(DialogResult.OK)
+                                                           Ui.OnMessage(DialogResult.OK)
                                                            f.cmdLoan.PerformClick()
                                                            afterLoan = f.lbCatalogNumbers.Items.Cast(Of String)().ToArray()
                                                            f.txtCatalogNumber.Text = "T2"
                                                            f.cmdAdd.PerformClick()
-                                                           OnMessages(DialogResult.OK)
+                                                           Ui.OnMessage(DialogResult.OK)
                                                            f.TabControl1.SelectedIndex = 1
                                                            f.cmdReturn.PerformClick()
                                                            afterReturn = f.lbCatalogNumbers.Items.Cast(Of String)().ToArray()
@@ -175,14 +155,14 @@ Public Class LoanTests
                    LSD.dsMain.LoanHistory.AddLoanHistoryRow(Now.AddDays(-1), "H1", "RETURN", "")
                    LSD.dsMain.LoanHistory.AddLoanHistoryRow(Now, "H2", "LOAN", "Ann")
                    LSD.SaveData()
-                   SelectRows(Ui.Main.ugTitles, "Catalog Number", "H1")
+                   Ui.SelectRows(Ui.Main.ugTitles, "Catalog Number", "H1")
                    Ui.Main.TabControl1.SelectedIndex = 3
                    Try
                        Dim g As UltraGrid = Ui.Main.ugLoanHistory
                        Assert.Equal({"RETURN", "LOAN"}, {CStr(g.Rows(0).Cells("Transaction").Value), CStr(g.Rows(1).Cells("Transaction").Value)})
                        Assert.Equal(2, g.Rows.Count)
                        ' Another record shown on that tab lists its own history.
-                       SelectRows(Ui.Main.ugTitles, "Catalog Number", "H2")
+                       Ui.SelectRows(Ui.Main.ugTitles, "Catalog Number", "H2")
                        Assert.Equal(1, g.Rows.Count)
                        Assert.Equal("Ann", g.Rows(0).Cells("Borrower").Value)
                    Finally
@@ -213,7 +193,7 @@ Public Class LoanTests
                                                     f.txtDisplayName.Text = "Carol"
                                                     f.txtEmail.Text = "x@example.com"
                                                     f.cmdSaveRecord.PerformClick()
-                                                    SelectRows(g, "Display Name", "Bob")
+                                                    Ui.SelectRows(g, "Display Name", "Bob")
                                                     onLoan = f.ugItemsOnLoan.Rows.All.Cast(Of UltraGridRow)().Select(Function(r) CStr(r.Cells("Catalog Number").Value)).ToArray()
                                                     loanHistory = f.ugLoanHistory.Rows.All.Cast(Of UltraGridRow)().Select(Function(r) CStr(r.Cells("Title").Value & " " & r.Cells("Media Type").Value)).ToArray()
                                                     f.txtDisplayName.Text = "Robert"
@@ -243,13 +223,13 @@ Public Class LoanTests
                    LSD.dsMain.People.AddPeopleRow("Alice", "", "", "", "", "", "", "", "", "", "None")
                    AddItems("Bob", "D1")
                    Ui.OnDialog(Of frmBorrowers)(Sub(f)
-                                                    OnMessages(DialogResult.OK, DialogResult.OK, DialogResult.Yes)
-                                                    SelectRows(f.ugBorrowers, "Display Name", "Bob")
+                                                    Ui.OnMessage(DialogResult.OK, DialogResult.OK, DialogResult.Yes)
+                                                    Ui.SelectRows(f.ugBorrowers, "Display Name", "Bob")
                                                     f.cmdDeleteRecord.PerformClick()
                                                     f.cmdAddRecord.PerformClick()
                                                     f.txtDisplayName.Text = "Alice"
                                                     f.cmdSaveRecord.PerformClick()
-                                                    SelectRows(f.ugBorrowers, "Display Name", "Alice")
+                                                    Ui.SelectRows(f.ugBorrowers, "Display Name", "Alice")
                                                     f.cmdDeleteRecord.PerformClick()
                                                     f.cmdClose.PerformClick()
                                                 End Sub)

@@ -12,17 +12,6 @@ Public Class RecordsTests
         LSD.SaveData()
     End Sub
 
-    ''' <summary>Selects exactly the grid rows with these catalog numbers, as a user's click does.</summary>
-    Private Shared Sub SelectRows(ByVal ParamArray catalogNumbers() As String)
-        Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Ui.Main.ugTitles
-        g.Selected.Rows.Clear()
-        For Each n As String In catalogNumbers
-            For i As Integer = 0 To g.Rows.Count - 1
-                If g.Rows(i).Cells("Catalog Number").Value = n Then g.Rows(i).Selected = True
-            Next
-        Next
-    End Sub
-
     Private Shared Function CatalogNumbers(ByVal path As String) As String()
         Return Ui.FileTable(path, "Main").Select("", "[Catalog Number]").Select(Function(r) CStr(r("Catalog Number"))).ToArray()
     End Function
@@ -87,14 +76,14 @@ Public Class RecordsTests
                    Dim path As String = Ui.NewLibrary()
                    AddRows(2)
                    Ui.OpenLibrary(path)
-                   SelectRows("N1")
+                   Ui.SelectRows(Ui.Main.ugTitles, "Catalog Number", "N1")
                    Ui.Main.txtTitle.Text = "Edited"
                    Ui.Main.txtLocation.Text = "Shelf 2"
                    Ui.Main.txtPieces.Text = "3"
                    Ui.Click(Ui.Main, "cmdSaveRecord")
 
                    Ui.OpenLibrary(path)
-                   SelectRows("N1")
+                   Ui.SelectRows(Ui.Main.ugTitles, "Catalog Number", "N1")
                    Assert.Equal("Edited", Ui.Main.txtTitle.Text)
                    Assert.Equal("Shelf 2", Ui.Main.txtLocation.Text)
                    Assert.Equal("3", Ui.Main.txtPieces.Text)
@@ -124,7 +113,7 @@ Public Class RecordsTests
                    Ui.Click(Ui.Main, "cmdAddRecord")
                    Assert.Equal(wasEnabled, Ui.Main.Enabled)
 
-                   SelectRows("N2")
+                   Ui.SelectRows(Ui.Main.ugTitles, "Catalog Number", "N2")
                    Ui.Main.txtCatalogNumber.Text = "N1"
                    Ui.OnMessage(DialogResult.OK)
                    Ui.Click(Ui.Main, "cmdSaveRecord")
@@ -171,7 +160,7 @@ Public Class RecordsTests
                    Dim path As String = Ui.NewLibrary()
                    AddRows(4)
                    Ui.OpenLibrary(path)
-                   SelectRows("N1")
+                   Ui.SelectRows(Ui.Main.ugTitles, "Catalog Number", "N1")
                    Ui.OnMessage(DialogResult.No)
                    Ui.Click(Ui.Main, "cmdDeleteRecord")
                    Assert.Equal({"N1", "N2", "N3", "N4"}, CatalogNumbers(path))
@@ -179,7 +168,7 @@ Public Class RecordsTests
                    Ui.Click(Ui.Main, "cmdDeleteRecord")
                    Assert.Equal({"N2", "N3", "N4"}, CatalogNumbers(path))
 
-                   SelectRows("N2", "N4")
+                   Ui.SelectRows(Ui.Main.ugTitles, "Catalog Number", "N2", "N4")
                    Ui.OnMessage(DialogResult.No)
                    Ui.Click(Ui.Main, "cmDelete")
                    Assert.Equal(3, CatalogNumbers(path).Length)

@@ -25,12 +25,6 @@ Public Class ReportTests
         modData.LSD.SaveData()
     End Sub
 
-    Private Shared Sub SelectRows(ByVal ParamArray titles() As String)
-        For i As Integer = 0 To Ui.Main.ugTitles.Rows.Count - 1
-            Ui.Main.ugTitles.Rows(i).Selected = titles.Contains(CStr(Ui.Main.ugTitles.Rows(i).Cells("Title").Value))
-        Next
-    End Sub
-
     Private Shared Function Viewers() As List(Of frmReportViewer)
         Return System.Windows.Forms.Application.OpenForms.OfType(Of frmReportViewer)().ToList()
     End Function
@@ -90,7 +84,7 @@ Public Class ReportTests
                    Ui.Invoke(Ui.Main, "menuViewArtist_Click", Ui.Main.menuViewArtist, EventArgs.Empty)
                    band.Columns("Category").Header.VisiblePosition = 0
                    Try
-                       SelectRows("Gamma Film", "Delta Book")
+                       Ui.SelectRows(Ui.Main.ugTitles, "Title", "Gamma Film", "Delta Book")
                        Ui.OnDialog(Of frmPrintList)(Sub(f)
                                                         f.txtReportTitle.Text = "My Picks"
                                                         f.cbColumnQty.Text = "3"
@@ -145,10 +139,10 @@ Public Class ReportTests
                    NewLibraryWithItems()
                    Dim before As Integer = Viewers().Count
                    Dim enabled As Boolean = Ui.Main.Enabled
-                   SelectRows()
+                   Ui.SelectRows(Ui.Main.ugTitles, "Title")
                    Ui.Click(Ui.Main, "cmPrintList")
                    Ui.Click(Ui.Main, "cmPrintLabels")
-                   SelectRows("Alpha Film")
+                   Ui.SelectRows(Ui.Main.ugTitles, "Title", "Alpha Film")
                    Ui.OnDialog(Of frmPrintList)(Sub(f) f.cmdCancel.PerformClick())
                    Ui.Click(Ui.Main, "cmPrintList")
                    Ui.OnDialog(Of frmPrintLabels)(Sub(f) f.cmdCancel.PerformClick())
@@ -163,7 +157,7 @@ Public Class ReportTests
     Public Sub BarcodeStyleLabelsCarryTheCatalogNumberAlone()
         Ui.Run(Sub()
                    NewLibraryWithItems()
-                   SelectRows("Beta Book")
+                   Ui.SelectRows(Ui.Main.ugTitles, "Title", "Beta Book")
                    Ui.OnDialog(Of frmPrintLabels)(Sub(f)
                                                       f.rbStyleBarcode.Checked = True
                                                       f.cmdPrint.PerformClick()

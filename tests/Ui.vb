@@ -112,13 +112,23 @@ Friend Module Ui
         OnDialog(Function(f) TypeOf f Is T, Sub(f) answer(DirectCast(f, T)))
     End Sub
 
-    ''' <summary>Answers the next message box with the given button; its text goes to Messages.</summary>
-    Friend Sub OnMessage(ByVal result As DialogResult)
-        OnDialog(Function(f) f.GetType().Name = "MessageBoxForm",
+    ''' <summary>Answers the next message boxes in turn with these buttons; their texts go to Messages.</summary>
+    Friend Sub OnMessage(ByVal ParamArray results() As DialogResult)
+        If results.Length = 0 Then Return
+        OnDialog(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.DialogResult = DialogResult.None,
                  Sub(f)
                      Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
-                     f.DialogResult = result
+                     f.DialogResult = results(0)
+                     OnMessage(results.Skip(1).ToArray())
                  End Sub)
+    End Sub
+
+    ''' <summary>Selects exactly the rows of the grid whose cell under key holds one of the values.</summary>
+    Friend Sub SelectRows(ByVal grid As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal key As String, ByVal ParamArray values() As String)
+        grid.Selected.Rows.Clear()
+        For i As Integer = 0 To grid.Rows.Count - 1
+            If values.Contains(CStr(grid.Rows(i).Cells(key).Value)) Then grid.Rows(i).Selected = True
+        Next
     End Sub
 
     ''' <summary>Answers the next open or save file dialog with the given path.</summary>
