@@ -683,8 +683,8 @@ Partial Public Class frmMain
         Dim f As DataRow
 
         Dim i As Integer
-        For i = 0 To ugTitles.Selected.Rows.Count - 1
-            ProgressBar1.Value = i
+        For i = ugTitles.Selected.Rows.Count - 1 To 0 Step -1
+            ProgressBar1.Value = ProgressBar1.Maximum - i
             lbl2.Text = ugTitles.Selected.Rows(i).Cells("Title").Value
             Application.DoEvents()
             f = LSD.dsMain.Main.Rows.Find(ugTitles.Selected.Rows(i).Cells("MainID").Value)

@@ -112,6 +112,35 @@ Public Class CatalogTests
     End Sub
 
     <Fact>
+    Public Sub ChangeFieldDataOnASearchedListChangesEveryRecordThatLeavesTheSearch()
+        Ui.Run(Sub()
+                   Dim path As String = Ui.NewLibrary()
+                   AddRecord("Alpha", "C1", "CD", "Rock")
+                   AddRecord("Beta", "C2", "CD", "Rock")
+                   AddRecord("Gamma", "C3", "CD", "Rock")
+                   Ui.OnDialog(Of frmSearch)(Sub(f)
+                                                 f.txtSearchFor.Text = "CD"
+                                                 f.cbTitle.Checked = False
+                                                 f.cbMediaType.Checked = True
+                                                 f.cmdOK.PerformClick()
+                                             End Sub)
+                   Ui.Click(Ui.Main, "cmdSearch")
+                   Ui.Click(Ui.Main, "cmSelectAll")
+                   Assert.Equal(3, Ui.Main.ugTitles.Selected.Rows.Count)
+                   Ui.OnDialog(Of frmChangeField)(Sub(f)
+                                                      f.cbField.SelectedItem = "Media Type"
+                                                      f.cbMediaTypes.Text = "Vinyl Record"
+                                                      f.cmdOK.PerformClick()
+                                                  End Sub)
+                   Ui.OnMessage(DialogResult.Yes)
+                   Ui.Click(Ui.Main, "cmChangeFieldData")
+
+                   Assert.Equal(Enumerable.Repeat("Vinyl Record", 3), Ui.FileTable(path, "Main").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Media Type"))))
+                   Assert.True(Ui.Main.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ChangeFieldDataRefusesEmptyTextAndChangesNothingOnCancelOrNo()
         Ui.Run(Sub()
                    Dim path As String = Ui.NewLibrary()
