@@ -367,6 +367,15 @@ Public Class frmBorrowers
                         dRow("Borrower") = txtDisplayName.Text
                     End If
                 Next
+
+                ' Items on loan carry the name too, so they stay with the renamed borrower and
+                ' the items on loan grid and the delete check keep finding them.
+                For Each dRow In LSD.dsMain.Main.Rows
+                    If dRow.Item("On Loan To").ToString = sBorrower Then
+                        dRow("On Loan To") = txtDisplayName.Text
+                    End If
+                Next
+                dvItemsOnLoan.RowFilter = "[On Loan To] = '" & Replace(txtDisplayName.Text, "'", "''") & "'"
             End If
 
         End If
@@ -404,6 +413,10 @@ Public Class frmBorrowers
             ' and the delete check sees no loaned items for the blank record.
             dvItemsOnLoan.RowFilter = "MainID = -1"
         End If
+
+        ' The loan history grid shows ShowRecord's query result rather than dvLoanHistory, so it
+        ' is emptied here.
+        ugLoanHistory.DataSource = Nothing
 
         ' Setting the flag last leaves the form in add mode for the next save.
         cbNewRecord.Checked = True

@@ -27,9 +27,9 @@ Public Class frmCategoriesAndMediaTypes
         ugCategories.DisplayLayout.Bands(0).Columns("Category").SortIndicator = Infragistics.Win.UltraWinGrid.SortIndicator.Ascending
 
         ' Preselects the first row in each grid so Edit and Delete have a selected row to act on
-        ' from the start.
-        ugMediaTypes.Rows(0).Selected = True
-        ugCategories.Rows(0).Selected = True
+        ' from the start; an empty list has none to select.
+        If ugMediaTypes.Rows.Count > 0 Then ugMediaTypes.Rows(0).Selected = True
+        If ugCategories.Rows.Count > 0 Then ugCategories.Rows(0).Selected = True
 
     End Sub
 
@@ -92,9 +92,10 @@ Public Class frmCategoriesAndMediaTypes
             ' rewrite the Main records afterwards.
             Dim oldName As String = ugMediaTypes.Selected.Rows(0).Cells(0).Value
             ' Keeps names unique. Because the unchanged name finds its own row, accepting the
-            ' default text is also refused here.
+            ' default text is also refused here; Find ignores case, so a change of case alone
+            ' finds its own row too and is let through.
             Dim dr As DataRow = LSD.dsMain.MediaTypes.Rows.Find(S)
-            If dr IsNot Nothing Then MsgBox("New Media Type name exists already", vbInformation, "Can Not Change") : Exit Sub
+            If dr IsNot Nothing AndAlso (S = oldName Or LCase(S) <> LCase(oldName)) Then MsgBox("New Media Type name exists already", vbInformation, "Can Not Change") : Exit Sub
 
             ' Changes the key value of the existing lookup row in place rather than deleting it
             ' and adding a new one.
@@ -126,7 +127,7 @@ Public Class frmCategoriesAndMediaTypes
             If S = "" Then Exit Sub
             Dim oldName As String = ugCategories.Selected.Rows(0).Cells(0).Value
             Dim dr As DataRow = LSD.dsMain.Categories.Rows.Find(S)
-            If dr IsNot Nothing Then MsgBox("New Category name exists already", vbInformation, "Can Not Change") : Exit Sub
+            If dr IsNot Nothing AndAlso (S = oldName Or LCase(S) <> LCase(oldName)) Then MsgBox("New Category name exists already", vbInformation, "Can Not Change") : Exit Sub
 
             LSD.dsMain.Categories.Rows.Find(oldName).Item("Category") = S
 
@@ -164,9 +165,9 @@ Public Class frmCategoriesAndMediaTypes
             S = ugMediaTypes.Selected.Rows(0).Cells(0).Value.ToString()
 
             'First see if the media type is used in any record
-            Dim dv As New DataView(LSD.dsMain.Main, "[Media Type] = '" & S.Replace("'", "''") & "'", "", DataViewRowState.Unchanged)
+            Dim dv As New DataView(LSD.dsMain.Main, "[Media Type] = '" & S.Replace("'", "''") & "'", "", DataViewRowState.CurrentRows)
             ' The filter doubles single quotes, so a name such as O'Brien becomes the literal
-            ' 'O''Brien'. The view counts only Main rows in the Unchanged state.
+            ' 'O''Brien'. The view counts every current Main row, saved or not.
             If dv.Count > 0 Then
                 MsgBox("Media Type is in use by one or more records, and hence, can not be deleted.  Change the Media Type for those records or delete those records and then you can delete the Media Type.", vbInformation, "Can Not Delete")
                 Exit Sub
@@ -190,7 +191,7 @@ Public Class frmCategoriesAndMediaTypes
             S = ugCategories.Selected.Rows(0).Cells(0).Value.ToString()
 
             'First see if the category is used in any record
-            Dim dv As New DataView(LSD.dsMain.Main, "Category = '" & S.Replace("'", "''") & "'", "", DataViewRowState.Unchanged)
+            Dim dv As New DataView(LSD.dsMain.Main, "Category = '" & S.Replace("'", "''") & "'", "", DataViewRowState.CurrentRows)
             If dv.Count > 0 Then
                 MsgBox("Category is in use by one or more records, and hence, can not be deleted.  Change the Category for those records or delete those records and then you can delete the Category.", vbInformation, "Can Not Delete")
                 Exit Sub

@@ -342,7 +342,7 @@ Partial Class frmPrintLabels
         'cmdPrint
         '
         Me.cmdPrint.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.cmdPrint.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.cmdPrint.DialogResult = System.Windows.Forms.DialogResult.None
         Me.cmdPrint.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.cmdPrint.Location = New System.Drawing.Point(266, 338)
         Me.cmdPrint.Name = "cmdPrint"

@@ -141,7 +141,7 @@ Module modData
 
         ''' <summary>
         ''' Returns True only if the statement ran. Any error, including calling this while conMain
-        ''' is already open, returns False and the message is dropped.
+        ''' is already open, returns False and the message is dropped; conMain is left closed.
         ''' </summary>
         Public Function ExecuteNonQuery(ByVal QueryString As String) As Boolean
             Try
@@ -154,13 +154,14 @@ Module modData
                 X.Connection.Close()
                 Return True
             Catch ex As Exception
+                conMain.Close()
                 Return False
             End Try
         End Function
 
         ''' <summary>
         ''' Returns Nothing on any error, so callers must check the result before using it. Like
-        ''' ExecuteNonQuery, this expects conMain to be closed on entry.
+        ''' ExecuteNonQuery, this expects conMain to be closed on entry and leaves it closed.
         ''' </summary>
         Public Function GetTableFromQuery(ByVal QueryString As String) As DataTable
             Dim dt As New DataTable
@@ -177,6 +178,7 @@ Module modData
 
                 Return dt
             Catch ex As Exception
+                conMain.Close()
                 Return Nothing
             End Try
         End Function

@@ -101,7 +101,7 @@ Module modUtils
 
     ''' <summary>
     ''' Returns the whole response body as text, or "" when no response is received. Errors while
-    ''' reading the body are not caught.
+    ''' reading the body are not caught. The reader and the response are closed either way.
     ''' </summary>
     Public Function DownloadFile(ByVal downloadUrl As String) As String
         Dim webr As System.Net.WebRequest
@@ -112,8 +112,11 @@ Module modUtils
         Catch ex As Exception
             Return ""
         End Try
-        Dim sr As New System.IO.StreamReader(rs.GetResponseStream())
-        Return sr.ReadToEnd
+        Using rs
+            Using sr As New System.IO.StreamReader(rs.GetResponseStream())
+                Return sr.ReadToEnd
+            End Using
+        End Using
     End Function
 
 End Module

@@ -62,9 +62,14 @@ Public Class CatalogTests
                    Dim path As String = Ui.NewLibrary()
                    AddRecord("Alpha", "C1", "DVD", "Drama")
                    AddRecord("Beta", "C2", "DVD", "Comedy")
+                   ' A record added and not yet saved uses Reference.
+                   LSD.dsMain.Main.AddMainRow(Now, "Gamma", "", "Reference", "DVD", "C3", Today, 1, 0, "", 0, "", "", DBNull.Value, DBNull.Value, 0, "")
                    Ui.OnDialog(Of frmCategoriesAndMediaTypes)(
                        Sub(f)
                            f.TabControl1.SelectedIndex = 1
+                           Ui.SelectRows(f.ugCategories, "Category", "Reference")
+                           Ui.OnMessage(DialogResult.OK)
+                           f.cmdDelete.PerformClick()
                            OnInput("Add Category", "drama")
                            Ui.OnMessage(DialogResult.OK)
                            f.cmdAdd.PerformClick()
@@ -78,12 +83,36 @@ Public Class CatalogTests
                        End Sub)
                    Ui.Click(Ui.Main, "cmdMediaAndCategories")
 
-                   Assert.Equal({"Category exists already", "New Category name exists already"}, Ui.Messages)
+                   Assert.StartsWith("Category is in use", Ui.Messages(0))
+                   Assert.Equal({"Category exists already", "New Category name exists already"}, Ui.Messages.Skip(1))
                    Dim categories As List(Of String) = Names(path, "Categories")
                    Assert.False(categories.Any(Function(c) c.ToLower() = "drama"))
                    Assert.Contains("Thriller", categories)
+                   Assert.Contains("Reference", categories)
                    Dim main As DataTable = Ui.FileTable(path, "Main")
-                   Assert.Equal({"Thriller", "Comedy"}, main.Rows.Cast(Of DataRow)().OrderBy(Function(r) r("Title")).Select(Function(r) CStr(r("Category"))))
+                   Assert.Equal({"Thriller", "Comedy", "Reference"}, main.Rows.Cast(Of DataRow)().OrderBy(Function(r) r("Title")).Select(Function(r) CStr(r("Category"))))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EmptyListsOpenWithNothingSelectedAndTakeANewEntry()
+        Ui.Run(Sub()
+                   Dim path As String = Ui.NewLibrary()
+                   For Each r As DataRow In LSD.dsMain.MediaTypes.Rows.Cast(Of DataRow)().Concat(LSD.dsMain.Categories.Rows.Cast(Of DataRow)()).ToArray()
+                       r.Delete()
+                   Next
+                   LSD.SaveData()
+                   Ui.OnDialog(Of frmCategoriesAndMediaTypes)(
+                       Sub(f)
+                           OnInput("Add Media Type", "Tape")
+                           f.cmdAdd.PerformClick()
+                           f.cmdClose.PerformClick()
+                       End Sub)
+                   Ui.Click(Ui.Main, "cmdMediaAndCategories")
+
+                   Assert.Equal({"Tape"}, Names(path, "MediaTypes"))
+                   Assert.Empty(Names(path, "Categories"))
+                   Assert.True(Ui.Main.Enabled)
                End Sub)
     End Sub
 

@@ -198,6 +198,9 @@ Public Class LoanTests
                                                     loanHistory = f.ugLoanHistory.Rows.All.Cast(Of UltraGridRow)().Select(Function(r) CStr(r.Cells("Title").Value & " " & r.Cells("Media Type").Value)).ToArray()
                                                     f.txtDisplayName.Text = "Robert"
                                                     f.cmdSaveRecord.PerformClick()
+                                                    ' B1 went with the rename, so Robert still may not be deleted.
+                                                    Ui.OnMessage(DialogResult.OK)
+                                                    f.cmdDeleteRecord.PerformClick()
                                                     f.cmdClose.PerformClick()
                                                 End Sub)
                    Ui.Click(Ui.Main, "cmdPeople")
@@ -212,6 +215,8 @@ Public Class LoanTests
                    Assert.Equal({"Alice", "Carol", "Robert"}, people.Select("", "[Display Name]").Select(Function(r) CStr(r("Display Name"))).ToArray())
                    Assert.Equal("x@example.com", people.Rows.Find("Carol")("Email"))
                    Assert.Equal({"B2 LOAN Robert", "B1 LOAN Robert"}, History(path))
+                   Assert.Equal("Robert", Item(path, "B1")("On Loan To"))
+                   Assert.StartsWith("Borrower has items on loan.", Ui.Messages.Single())
                End Sub)
     End Sub
 

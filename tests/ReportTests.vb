@@ -1,3 +1,4 @@
+Imports Absolute_Media_Library.My
 Imports DataDynamics.ActiveReports.Document
 
 Public Class ReportTests
@@ -50,11 +51,14 @@ Public Class ReportTests
     Public Sub InventoryReportsShowOneLinePerGroupAndTheTotals()
         Ui.Run(Sub()
                    NewLibraryWithItems()
+                   ' A statement or a query that fails leaves the library's connection closed for the next.
+                   Assert.False(LSD.ExecuteNonQuery("DELETE FROM Missing"))
                    Ui.Click(Ui.Main, "cmdReportInventoryByMediaType")
                    Dim lines As List(Of String) = ShownReport()
                    Assert.Equal({"Inventory by Media Type", "Media Type|Titles|On Loan|Avg. Value|Total Value", "Book|2|1|$12.63|$25.25", "DVD|2|0|$20.25|$40.50", "Total|4|1|$16.44|$65.75"}, lines.Take(5))
                    Assert.StartsWith("Absolute Media Library", lines.Last())
 
+                   Assert.Null(LSD.GetTableFromQuery("SELECT * FROM Missing"))
                    Ui.Click(Ui.Main, "cmdReportInventoryByCategory")
                    Assert.Equal({"Inventory by Category", "Category|Titles|On Loan|Avg. Value|Total Value", "Action|2|0|$7.88|$15.75", "Drama|2|1|$25.00|$50.00", "Total|4|1|$16.44|$65.75"}, ShownReport().Take(5))
 
@@ -130,6 +134,45 @@ Public Class ReportTests
                    ' Inside the margins (0.1875 left, 0.5 top) and the 0.1 perimeter, labels 2.75 apart and 1 down.
                    Assert.Equal({0.2875, 3.0375, 5.7875, 0.2875}, names.Select(Function(b) Math.Round(CDbl(b.X), 4)))
                    Assert.Equal({0.6, 0.6, 0.6, 1.6}, names.Select(Function(b) Math.Round(CDbl(b.Y), 4)))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LabelSettingsTakePresetsInTheUsersCultureAndRefuseABoxWithoutANumber()
+        Ui.Run(Sub()
+                   NewLibraryWithItems()
+                   Ui.Click(Ui.Main, "cmSelectAll")
+                   Dim before As Integer = Viewers().Count
+                   Dim afterRefusals As Double() = Nothing
+                   Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+                   Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+                   Try
+                       Ui.OnDialog(Of frmPrintLabels)(Sub(f)
+                                                          f.cbLabelType.SelectedIndex = 0
+                                                          f.cmdSetLabelPreset.PerformClick()
+                                                          f.cmdApply.PerformClick()
+                                                          f.txtPageHeight.Text = "12"
+                                                          f.txtHeight.Text = ""
+                                                          Ui.OnMessage(DialogResult.OK, DialogResult.OK)
+                                                          f.cmdApply.PerformClick()
+                                                          f.cmdPrint.PerformClick()
+                                                          afterRefusals = {MySettings.Default.LabelsPageWidth, MySettings.Default.LabelsLeftMargin, MySettings.Default.LabelWidth, MySettings.Default.LabelsPageHeight, MySettings.Default.LabelHeight}
+                                                          ' The dialog stays open for the box to be filled.
+                                                          Ui.OnDialog(Of frmPrintLabels)(Sub(g)
+                                                                                             g.txtHeight.Text = CStr(1.5)
+                                                                                             g.cmdPrint.PerformClick()
+                                                                                         End Sub)
+                                                      End Sub)
+                       Ui.Click(Ui.Main, "cmPrintLabels")
+                   Finally
+                       Threading.Thread.CurrentThread.CurrentCulture = culture
+                   End Try
+                   Assert.Equal({8.5, 0.1875, 2.625, 11, 1}, afterRefusals)
+                   Assert.Equal(0.1F, MySettings.Default.LabelPerimeterMargin)
+                   Assert.Equal(2, Ui.Messages.Count)
+                   Assert.Equal({12, 1.5}, {MySettings.Default.LabelsPageHeight, MySettings.Default.LabelHeight})
+                   Assert.Equal(before + 1, Viewers().Count)
+                   Viewers().Last().Close()
                End Sub)
     End Sub
 
