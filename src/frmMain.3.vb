@@ -101,8 +101,9 @@ Partial Public Class frmMain
         If Me.WindowState = FormWindowState.Maximized Or _
             Me.WindowState = FormWindowState.Minimized Then
             ' The size and position fields are left untouched in this branch, so they keep the
-            ' last values recorded while the window was in the normal state.
-            My.Settings.WindowMaximized = True
+            ' last values recorded while the window was in the normal state. A minimized window
+            ' is not stored as maximized, so the next start opens it at that normal size.
+            My.Settings.WindowMaximized = (Me.WindowState = FormWindowState.Maximized)
         Else
             '//window is NOT maximized, so read form attributes
             My.Settings.WindowMaximized = False

@@ -370,8 +370,11 @@ Partial Public Class frmMain
         Catch ex As Exception
             ' A failure is reported with the engine's own error message.
             MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Error Exporting")
+            panelProgress.Hide()
+            Exit Sub
         End Try
-        ' The panel is hidden whether the compact succeeded or threw.
+        ' The panel is hidden whether the compact succeeded or threw; only a success is reported
+        ' as complete.
         panelProgress.Hide()
         MsgBox("Export Complete", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "Export Complete")
 
@@ -409,6 +412,8 @@ Partial Public Class frmMain
             oJRO.CompactDatabase("Provider=Microsoft.Jet.OLEDB.4.0;Jet OLEDB:Database Password=" & Chr(34) & "YOUR_DB_PASSWORD" & Chr(34) & ";Data Source=" & LSD.DatabaseFile, ";Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & SaveFileDialog1.FileName & ";Jet OLEDB:Engine Type=5")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Error Exporting")
+            panelProgress.Hide()
+            Exit Sub
         End Try
         panelProgress.Hide()
         MsgBox("Export Complete", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "Export Complete")
@@ -454,8 +459,11 @@ Partial Public Class frmMain
             LSD.dsMain.WriteXml(SaveFileDialog1.FileName)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Error Exporting")
+            panelProgress.Hide()
+            Exit Sub
         End Try
-        ' The panel is hidden after both success and failure before the closing message appears.
+        ' The panel is hidden after both success and failure; the closing message follows only a
+        ' successful write.
         panelProgress.Hide()
         MsgBox("Export Complete", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "Export Complete")
     End Sub

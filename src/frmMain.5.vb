@@ -73,6 +73,10 @@ Partial Public Class frmMain
 
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error Exporting")
 
+            panelProgress.Hide()
+
+            Exit Sub
+
         End Try
 
         panelProgress.Hide()
@@ -131,6 +135,8 @@ Partial Public Class frmMain
             LSD.dsMain.People.WriteXml(SaveFileDialog1.FileName)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error Exporting")
+            panelProgress.Hide()
+            Exit Sub
         End Try
 
         panelProgress.Hide()
@@ -191,6 +197,10 @@ Partial Public Class frmMain
 
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error Exporting")
 
+            panelProgress.Hide()
+
+            Exit Sub
+
         End Try
 
         panelProgress.Hide()
@@ -248,6 +258,10 @@ Partial Public Class frmMain
         Catch ex As Exception
 
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error Exporting")
+
+            panelProgress.Hide()
+
+            Exit Sub
 
         End Try
 
@@ -307,6 +321,10 @@ Partial Public Class frmMain
         Catch ex As Exception
 
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error Exporting")
+
+            panelProgress.Hide()
+
+            Exit Sub
 
         End Try
 
@@ -485,10 +503,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmdPDS_ItemsOverdue_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPDS_ItemsOverdue.Click
-        ' Overdue means on loan with a due date strictly before today; ToShortDateString drops the
-        ' time part. For example, an item due yesterday matches, while an item due today does not
-        ' yet count as overdue.
-        LSD.SearchFilter = "([On Loan To] <> '' AND [On Loan To] IS NOT NULL) AND [Due Back Date] < #" & Now.ToShortDateString & "#"
+        ' Overdue means on loan with a due date strictly before today; the date is written without
+        ' its time, month first as the filter's # literals are read whatever the user's culture.
+        ' For example, an item due yesterday matches, while an item due today does not yet count as
+        ' overdue.
+        LSD.SearchFilter = "([On Loan To] <> '' AND [On Loan To] IS NOT NULL) AND [Due Back Date] < #" & Now.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "#"
 
         LoadGrid()
     End Sub

@@ -329,8 +329,9 @@ Partial Public Class frmMain
 
             ' Cancelled is tested only after the current item is fully updated, so a cancel never
             ' leaves one item half-loaned; items already done are still committed by SaveData
-            ' below.
+            ' below, and itemCount is set to one less than the number done, for the message.
             If Cancelled = True Then
+                itemCount -= i
                 Exit For
             End If
 
@@ -350,8 +351,8 @@ Partial Public Class frmMain
         LSD.SaveData()
         UpdateStatusBar()
         panelProgress.Hide()
-        ' itemCount held the last index, so adding 1 turns it back into the number of selected
-        ' rows for the message.
+        ' itemCount held the last index, so adding 1 turns it back into the number of rows
+        ' loaned for the message.
         itemCount += 1
         MsgBox(itemCount.ToString & " item(s) loaned to " & LoanedTo, MsgBoxStyle.Information, "Loan Complete")
 
@@ -407,6 +408,7 @@ Partial Public Class frmMain
 
             LSD.dsMain.LoanHistory.AddLoanHistoryRow(Now(), s, "RETURN", "")
             If Cancelled = True Then
+                itemCount -= i
                 Exit For
             End If
 

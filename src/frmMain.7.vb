@@ -165,12 +165,13 @@ Partial Public Class frmMain
 
         If SR = System.Windows.Forms.DialogResult.OK Then
             Select Case LoginAs
+                ' A password that the library does not hold (null) matches nothing.
                 Case "Browser"
-                    LoginFailed = Not (LoginPassword = LSD.dsMain.Config.Rows(0)("BrowsePassword"))
+                    LoginFailed = IsDBNull(LSD.dsMain.Config.Rows(0)("BrowsePassword")) OrElse Not (LoginPassword = LSD.dsMain.Config.Rows(0)("BrowsePassword"))
                 Case "Editor"
-                    LoginFailed = Not (LoginPassword = LSD.dsMain.Config.Rows(0)("EditPassword"))
+                    LoginFailed = IsDBNull(LSD.dsMain.Config.Rows(0)("EditPassword")) OrElse Not (LoginPassword = LSD.dsMain.Config.Rows(0)("EditPassword"))
                 Case "Administrator"
-                    LoginFailed = Not (LoginPassword = LSD.dsMain.Config.Rows(0)("AdminPassword"))
+                    LoginFailed = IsDBNull(LSD.dsMain.Config.Rows(0)("AdminPassword")) OrElse Not (LoginPassword = LSD.dsMain.Config.Rows(0)("AdminPassword"))
                 Case Else
                     LoginFailed = True
             End Select

@@ -109,9 +109,9 @@ Public Class MaintenanceTests
                    IO.File.WriteAllText(target, "not a library")
                    Ui.OnFileDialog(target)
                    Ui.OnMessage(DialogResult.OK)
-                   Ui.OnMessage(DialogResult.OK)
                    Ui.Click(Ui.Main, "menuExportDBtoAccess2000")
-                   Assert.Equal(2, Ui.Messages.Count)
+                   ' The error alone: no export is reported as complete.
+                   Assert.Equal(1, Ui.Messages.Count)
                    Assert.Contains("already exists", Ui.Messages(0))
                    Assert.Equal("not a library", IO.File.ReadAllText(target))
 

@@ -115,6 +115,19 @@ Public Class SecurityTests
                    Ui.Click(m, "cmdLogin")
                    Assert.Equal({"Login Failed"}, Ui.Messages.ToArray())
                    Assert.Equal("", LSD.DatabaseFile)
+
+                   ' With no editor password held (null), an Editor login fails like a wrong one.
+                   Dim d As New modData.LSData With {.DatabaseFile = path}
+                   d.SetConnectionString()
+                   d.GetData()
+                   d.dsMain.Config.Rows(0)("EditPassword") = DBNull.Value
+                   d.SaveData()
+                   Ui.Messages.Clear()
+                   OnLogin("Editor", "")
+                   Ui.OnMessage(DialogResult.OK)
+                   Ui.OpenLibrary(path)
+                   Assert.Equal({"Login Failed"}, Ui.Messages.ToArray())
+                   Assert.Equal("", LSD.DatabaseFile)
                End Sub)
     End Sub
 
