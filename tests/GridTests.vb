@@ -98,13 +98,7 @@ Public Class GridTests
                    Ui.Click(Ui.Main, "cmdPDS_ItemsOnLoan")
                    Assert.Equal({"Due Today", "Late", "Later"}, ListedSorted())
                    ' Due today is not yet overdue; the same where the culture writes the day first.
-                   Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-                   Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
-                   Try
-                       Ui.Click(Ui.Main, "cmdPDS_ItemsOverdue")
-                   Finally
-                       Threading.Thread.CurrentThread.CurrentCulture = culture
-                   End Try
+                   Ui.InCulture("en-GB", Sub() Ui.Click(Ui.Main, "cmdPDS_ItemsOverdue"))
                    Assert.Equal({"Late"}, Listed())
                    Assert.Equal("Listed  1", Ui.Main.slblListed.Text)
                    Assert.True(Ui.Main.cmdStopSearch.Enabled)

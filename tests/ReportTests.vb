@@ -144,29 +144,23 @@ Public Class ReportTests
                    Ui.Click(Ui.Main, "cmSelectAll")
                    Dim before As Integer = Viewers().Count
                    Dim afterRefusals As Double() = Nothing
-                   Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-                   Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
-                   Try
-                       Ui.OnDialog(Of frmPrintLabels)(Sub(f)
-                                                          f.cbLabelType.SelectedIndex = 0
-                                                          f.cmdSetLabelPreset.PerformClick()
-                                                          f.cmdApply.PerformClick()
-                                                          f.txtPageHeight.Text = "12"
-                                                          f.txtHeight.Text = ""
-                                                          Ui.OnMessage(DialogResult.OK, DialogResult.OK)
-                                                          f.cmdApply.PerformClick()
-                                                          f.cmdPrint.PerformClick()
-                                                          afterRefusals = {MySettings.Default.LabelsPageWidth, MySettings.Default.LabelsLeftMargin, MySettings.Default.LabelWidth, MySettings.Default.LabelsPageHeight, MySettings.Default.LabelHeight}
-                                                          ' The dialog stays open for the box to be filled.
-                                                          Ui.OnDialog(Of frmPrintLabels)(Sub(g)
-                                                                                             g.txtHeight.Text = CStr(1.5)
-                                                                                             g.cmdPrint.PerformClick()
-                                                                                         End Sub)
-                                                      End Sub)
-                       Ui.Click(Ui.Main, "cmPrintLabels")
-                   Finally
-                       Threading.Thread.CurrentThread.CurrentCulture = culture
-                   End Try
+                   Ui.OnDialog(Of frmPrintLabels)(Sub(f)
+                                                      f.cbLabelType.SelectedIndex = 0
+                                                      f.cmdSetLabelPreset.PerformClick()
+                                                      f.cmdApply.PerformClick()
+                                                      f.txtPageHeight.Text = "12"
+                                                      f.txtHeight.Text = ""
+                                                      Ui.OnMessage(DialogResult.OK, DialogResult.OK)
+                                                      f.cmdApply.PerformClick()
+                                                      f.cmdPrint.PerformClick()
+                                                      afterRefusals = {MySettings.Default.LabelsPageWidth, MySettings.Default.LabelsLeftMargin, MySettings.Default.LabelWidth, MySettings.Default.LabelsPageHeight, MySettings.Default.LabelHeight}
+                                                      ' The dialog stays open for the box to be filled.
+                                                      Ui.OnDialog(Of frmPrintLabels)(Sub(g)
+                                                                                         g.txtHeight.Text = CStr(1.5)
+                                                                                         g.cmdPrint.PerformClick()
+                                                                                     End Sub)
+                                                  End Sub)
+                   Ui.InCulture("de-DE", Sub() Ui.Click(Ui.Main, "cmPrintLabels"))
                    Assert.Equal({8.5, 0.1875, 2.625, 11, 1}, afterRefusals)
                    Assert.Equal(0.1F, MySettings.Default.LabelPerimeterMargin)
                    Assert.Equal(2, Ui.Messages.Count)

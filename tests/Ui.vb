@@ -61,6 +61,17 @@ Friend Module Ui
         End Get
     End Property
 
+    ''' <summary>Runs the steps with the UI thread's culture set to the named one, then puts it back.</summary>
+    Friend Sub InCulture(ByVal name As String, ByVal steps As Action)
+        Dim culture As Globalization.CultureInfo = Thread.CurrentThread.CurrentCulture
+        Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(name)
+        Try
+            steps()
+        Finally
+            Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
     ''' <summary>Sets the program's command-line arguments (the test runner's otherwise).</summary>
     Friend Sub CommandLine(ByVal ParamArray args() As String)
         GetType(Microsoft.VisualBasic.ApplicationServices.ConsoleApplicationBase).GetProperty("InternalCommandLine", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(MyProject.Application, New ObjectModel.ReadOnlyCollection(Of String)(args))
