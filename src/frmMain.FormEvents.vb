@@ -3,12 +3,6 @@ Imports Infragistics.Win.UltraWinGrid
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-
-#Region " Windows Form Designer generated code "
-
-
-#End Region
-
     ''' <summary>
     ''' Shows the splash, runs the startup checks and loads settings, then opens a library: a
     ''' non-empty first command-line argument wins over the saved startup file.

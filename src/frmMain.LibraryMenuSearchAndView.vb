@@ -4,10 +4,6 @@ Imports Microsoft.Office.Interop
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
-
-#End Region
-
     ''' <summary>
     ''' Exports every row of the Main table as one XML file, and will not replace a file that
     ''' already exists. The four handlers below follow the same steps for other tables, so a change
