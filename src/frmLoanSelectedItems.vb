@@ -11,7 +11,7 @@ Public Class frmLoanSelectedItems
     'so we can change the sorting and filtering
     Dim dvBorrowers As DataView
 
-    Private Sub frmLoanTransactions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmLoanSelectedItems_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'assign our data view to the people table
         dvBorrowers = New DataView(LSD.dsMain.People, "", "[Display Name]", DataViewRowState.CurrentRows)
 
@@ -28,7 +28,7 @@ Public Class frmLoanSelectedItems
         cbBorrower.Text = ""
     End Sub
 
-    Private Sub frmLoanTransactions_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmLoanSelectedItems_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         'set the focus to the borrowers combobox, speeds up the process as they dont need to click on it
         cbBorrower.Focus()
     End Sub
