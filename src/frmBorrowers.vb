@@ -236,9 +236,7 @@ Public Class frmBorrowers
         ' example, O'Neil becomes 'O''Neil'. Newest loans come first, matching the descending sort
         ' set on the grid's Date column.
         SSQL = "SELECT LH.Date, M.Title, M.[Media Type], LH.[Catalog Number] FROM LoanHistory as LH INNER JOIN [Main] as M ON M.[Catalog Number] = LH.[Catalog Number] WHERE LH.Borrower = '" & Replace(txtDisplayName.Text, "'", "''") & "' ORDER BY LH.Date DESC"
-        Dim dt As New DataTable
-        dt = LSD.GetTableFromQuery(SSQL)
-        ugLoanHistory.DataSource = dt
+        ugLoanHistory.DataSource = LSD.GetTableFromQuery(SSQL)
 
         'Load up the items on loan dataview
         dvItemsOnLoan = New DataView(LSD.dsMain.Main, "[On Loan To] = '" & Replace(txtDisplayName.Text, "'", "''") & "'", "", DataViewRowState.CurrentRows)

@@ -301,7 +301,6 @@ Partial Public Class frmMain
         Dim i As Integer
         Dim s As String
         Dim dr As DataRow
-        Dim tempID As Integer
         Dim itemCount As Integer = ugTitles.Selected.Rows.Count - 1
 
         ' BeginUpdate stops the grid repainting for each row edit; EndUpdate after the loop
@@ -315,12 +314,11 @@ Partial Public Class frmMain
             Application.DoEvents()
 
             s = ugTitles.Selected.Rows(i).Cells("Catalog Number").Value
-            tempID = ugTitles.Selected.Rows(i).Cells("MainID").Value
 
             ' Each item gets its loan fields set, its borrow count increased and a LOAN entry in
             ' LoanHistory keyed by catalog number, and all of it stays in memory until SaveData
             ' below.
-            dr = LSD.dsMain.Main.FindByMainID(tempID)
+            dr = LSD.dsMain.Main.FindByMainID(ugTitles.Selected.Rows(i).Cells("MainID").Value)
             dr.Item("On Loan To") = LoanedTo
             dr.Item("Loan Date") = Now()
             dr.Item("Due Back Date") = DueBackDate
@@ -384,7 +382,6 @@ Partial Public Class frmMain
         Dim i As Integer
         Dim s As String
         Dim dr As DataRow
-        Dim tempID As Integer
         Dim itemCount As Integer = ugTitles.Selected.Rows.Count - 1
 
         ugTitles.BeginUpdate()
@@ -396,9 +393,8 @@ Partial Public Class frmMain
             Application.DoEvents()
 
             s = ugTitles.Selected.Rows(i).Cells("Catalog Number").Value
-            tempID = ugTitles.Selected.Rows(i).Cells("MainID").Value
 
-            dr = LSD.dsMain.Main.FindByMainID(tempID)
+            dr = LSD.dsMain.Main.FindByMainID(ugTitles.Selected.Rows(i).Cells("MainID").Value)
             ' Setting On Loan To to DBNull rather than an empty string matters to the inventory
             ' reports, whose COUNT([On Loan To]) counts only non-null values, so returned items
             ' drop out of the On Loan total.

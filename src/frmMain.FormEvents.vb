@@ -74,9 +74,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub frmMain_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' KeyData includes the modifier keys, so Shift+F3 or Ctrl+F3 will not match the F3 case.
-        Dim key As Keys = e.KeyData
-
-        Select Case key
+        Select Case e.KeyData
             Case Keys.F3
                 ' Reuses the search button's handler with Nothing as its EventArgs, so that
                 ' handler must not read e.

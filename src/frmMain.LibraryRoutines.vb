@@ -88,8 +88,7 @@ Partial Public Class frmMain
         cmdViewGrid.Enabled = True
         cmdViewRecord.Enabled = True
 
-        Dim fname As String = My.Computer.FileSystem.GetName(LSD.DatabaseFile)
-        slblLibraryName.Text = fname
+        slblLibraryName.Text = My.Computer.FileSystem.GetName(LSD.DatabaseFile)
 
         UpdateStatusBar()
 
@@ -158,12 +157,7 @@ Partial Public Class frmMain
 
     Private Sub Login()
 
-        Dim clogin As New frmLogin
-        Dim SR As System.Windows.Forms.DialogResult = Nothing
-
-        SR = frmLogin.ShowDialog()
-
-        If SR = System.Windows.Forms.DialogResult.OK Then
+        If frmLogin.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             Select Case LoginAs
                 ' A password that the library does not hold (null) matches nothing.
                 Case "Browser"
