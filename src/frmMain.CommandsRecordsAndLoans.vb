@@ -678,17 +678,17 @@ Partial Public Class frmMain
 
         ClearRecord()
 
-        Dim f As DataRow
+        Dim dr As DataRow
 
         Dim i As Integer
         For i = ugTitles.Selected.Rows.Count - 1 To 0 Step -1
             ProgressBar1.Value = ProgressBar1.Maximum - i
             lbl2.Text = ugTitles.Selected.Rows(i).Cells("Title").Value
             Application.DoEvents()
-            f = LSD.dsMain.Main.Rows.Find(ugTitles.Selected.Rows(i).Cells("MainID").Value)
+            dr = LSD.dsMain.Main.Rows.Find(ugTitles.Selected.Rows(i).Cells("MainID").Value)
             ' The column is picked by name at run time, so PassString must match a Main column
             ' name and PassObject must fit that column's type.
-            f.Item(LSD.PassString) = LSD.PassObject
+            dr.Item(LSD.PassString) = LSD.PassObject
             Application.DoEvents()
             UpdateStatusBar()
             If Cancelled Then Exit For

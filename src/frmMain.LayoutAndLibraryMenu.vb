@@ -275,17 +275,17 @@ Partial Public Class frmMain
         Dim DBFile As String
         Dim Response As DialogResult
         Dim s As String
-        Dim ver7 As String = ""
-        ' Structure versions other than 7 and 9 leave ver7 empty, so the warning is shown without
-        ' a version paragraph.
+        Dim versionNote As String = ""
+        ' Structure versions other than 7 and 9 leave versionNote empty, so the warning is shown
+        ' without a version paragraph.
         Select Case LSD.DatabaseStructureVersion
             Case 7
-                ver7 = "This library file is a version 7 database structure and can only be edited using Microsoft Access® 97.  If you upgrade this database structure to version 9, it can be edited in Microsoft Access® version 2000 or 2003."
+                versionNote = "This library file is a version 7 database structure and can only be edited using Microsoft Access® 97.  If you upgrade this database structure to version 9, it can be edited in Microsoft Access® version 2000 or 2003."
             Case 9
-                ver7 = "This library file is a version 9 database structure and can only be edited using Microsoft Access® 2000 or 2003.  If you have Microsoft Access® 97, you may downgrade the database structure to version 7 before proceeding."
+                versionNote = "This library file is a version 9 database structure and can only be edited using Microsoft Access® 2000 or 2003.  If you have Microsoft Access® 97, you may downgrade the database structure to version 7 before proceeding."
         End Select
 
-        s = "IMPORTANT - PLEASE READ" & vbCrLf & vbCrLf & ver7 & vbCrLf & vbCrLf & Application.ProductName & " will close the open library and attempt to open it in Microsoft Access®.  This option is for advanced database users who are familiar with Microsoft Access® and how to properly import data into the appropriate fields.  By editing your library in Microsoft Access®, you understand that " & Application.CompanyName & " is not liable for any damages resulting from improper use.  Opening the database in Microsoft Access® is for the purpose of importing new records.  Making any other changes to the database objects can result in a database that is unreadable by " & Application.ProductName & ".  After you finish, you will need to close Microsoft Access® and manually reopen the library on this PC and any network client PCs (of which, if you have any, should not be accessing the database while you are working with it in Microsoft Access®." & vbCrLf & vbCrLf & "Are you ready to proceed?"
+        s = "IMPORTANT - PLEASE READ" & vbCrLf & vbCrLf & versionNote & vbCrLf & vbCrLf & Application.ProductName & " will close the open library and attempt to open it in Microsoft Access®.  This option is for advanced database users who are familiar with Microsoft Access® and how to properly import data into the appropriate fields.  By editing your library in Microsoft Access®, you understand that " & Application.CompanyName & " is not liable for any damages resulting from improper use.  Opening the database in Microsoft Access® is for the purpose of importing new records.  Making any other changes to the database objects can result in a database that is unreadable by " & Application.ProductName & ".  After you finish, you will need to close Microsoft Access® and manually reopen the library on this PC and any network client PCs (of which, if you have any, should not be accessing the database while you are working with it in Microsoft Access®." & vbCrLf & vbCrLf & "Are you ready to proceed?"
         Response = MsgBox(s, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirm")
         ' MsgBox returns a MsgBoxResult. Its No value equals DialogResult.No, so this comparison
         ' matches a No answer.

@@ -11,7 +11,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub menuExportXMLMain_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuExportXMLMain.Click
 
-        Dim intResponse As DialogResult
+        Dim response As DialogResult
 
         ' SaveFileDialog1 is shared by all five exports and keeps its property values between
         ' uses, so every field is set again here. Otherwise the title and file name of the
@@ -29,11 +29,11 @@ Partial Public Class frmMain
 
         End With
 
-        intResponse = SaveFileDialog1.ShowDialog(Me)
+        response = SaveFileDialog1.ShowDialog(Me)
 
         ' Only Cancel stops the export; any other result, normally OK, goes ahead with the chosen
         ' path.
-        If intResponse = Windows.Forms.DialogResult.Cancel Then
+        If response = Windows.Forms.DialogResult.Cancel Then
 
             Exit Sub
 
@@ -87,7 +87,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub menuExportXMLPeople_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuExportXMLPeople.Click
 
-        Dim intResponse As DialogResult
+        Dim response As DialogResult
 
         With SaveFileDialog1
 
@@ -100,9 +100,9 @@ Partial Public Class frmMain
 
         End With
 
-        intResponse = SaveFileDialog1.ShowDialog(Me)
+        response = SaveFileDialog1.ShowDialog(Me)
 
-        If intResponse = Windows.Forms.DialogResult.Cancel Then
+        If response = Windows.Forms.DialogResult.Cancel Then
 
             Exit Sub
 
@@ -147,7 +147,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub menuExportXMLLoanHistory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuExportXMLLoanHistory.Click
 
-        Dim intResponse As DialogResult
+        Dim response As DialogResult
 
         With SaveFileDialog1
 
@@ -160,9 +160,9 @@ Partial Public Class frmMain
 
         End With
 
-        intResponse = SaveFileDialog1.ShowDialog(Me)
+        response = SaveFileDialog1.ShowDialog(Me)
 
-        If intResponse = Windows.Forms.DialogResult.Cancel Then
+        If response = Windows.Forms.DialogResult.Cancel Then
 
             Exit Sub
 
@@ -211,7 +211,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub menuExportXMLMediaTypes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuExportXMLMediaTypes.Click
 
-        Dim intResponse As DialogResult
+        Dim response As DialogResult
 
         With SaveFileDialog1
 
@@ -224,9 +224,9 @@ Partial Public Class frmMain
 
         End With
 
-        intResponse = SaveFileDialog1.ShowDialog(Me)
+        response = SaveFileDialog1.ShowDialog(Me)
 
-        If intResponse = Windows.Forms.DialogResult.Cancel Then
+        If response = Windows.Forms.DialogResult.Cancel Then
 
             Exit Sub
 
@@ -274,7 +274,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub menuExportXMLCategories_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuExportXMLCategories.Click
 
-        Dim intResponse As DialogResult
+        Dim response As DialogResult
 
         With SaveFileDialog1
 
@@ -287,9 +287,9 @@ Partial Public Class frmMain
 
         End With
 
-        intResponse = SaveFileDialog1.ShowDialog(Me)
+        response = SaveFileDialog1.ShowDialog(Me)
 
-        If intResponse = Windows.Forms.DialogResult.Cancel Then
+        If response = Windows.Forms.DialogResult.Cancel Then
 
             Exit Sub
 
@@ -360,16 +360,16 @@ Partial Public Class frmMain
         ' Does nothing when no file is open or the Main table has no rows. Or evaluates both
         ' sides, so dsMain.Main is read even when DatabaseFile is empty.
         If LSD.DatabaseFile = "" Or LSD.dsMain.Main.Rows.Count = 0 Then Exit Sub
-        Dim intResponse As DialogResult
+        Dim response As DialogResult
 
         Dim strMessage As String
         strMessage = "Are you sure you want to compact the currently open library database?  It is VERY IMPORTANT that no other users are accessing the library during the compaction process."
 
-        ' MsgBox returns a MsgBoxResult, and its Yes and No values match DialogResult Yes and No.
-        ' Because of that, the cast and the comparison with DialogResult.No work.
-        intResponse = CType(MsgBox(strMessage, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Confirm"), DialogResult)
+        ' MsgBox returns a MsgBoxResult, and its Yes and No values match DialogResult Yes and No,
+        ' so the comparison with DialogResult.No works.
+        response = MsgBox(strMessage, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Confirm")
 
-        If intResponse = Windows.Forms.DialogResult.No Then Exit Sub
+        If response = Windows.Forms.DialogResult.No Then Exit Sub
 
 
         lblMessage.Text = "Backing Up Library to Backups Folder..."
@@ -385,8 +385,8 @@ Partial Public Class frmMain
         If Not LSD.BackupLibrary() Then
 
             strMessage = "Backup Failed.  Would you still like to continue?"
-            intResponse = CType(MsgBox(strMessage, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Confirm"), DialogResult)
-            If intResponse = Windows.Forms.DialogResult.No Then
+            response = MsgBox(strMessage, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Confirm")
+            If response = Windows.Forms.DialogResult.No Then
                 ' The progress panel has to be hidden on this early exit, because it was already
                 ' shown before the backup started.
                 panelProgress.Hide()

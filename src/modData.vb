@@ -145,13 +145,13 @@ Module modData
         ''' </summary>
         Public Function ExecuteNonQuery(ByVal QueryString As String) As Boolean
             Try
-                Dim X As New OleDb.OleDbCommand(QueryString, conMain)
-                X.CommandType = CommandType.Text
+                Dim cmd As New OleDb.OleDbCommand(QueryString, conMain)
+                cmd.CommandType = CommandType.Text
                 ' The connection is opened explicitly here because a command, unlike an adapter,
                 ' does not open it by itself.
-                X.Connection.Open()
-                X.ExecuteNonQuery()
-                X.Connection.Close()
+                cmd.Connection.Open()
+                cmd.ExecuteNonQuery()
+                cmd.Connection.Close()
                 Return True
             Catch ex As Exception
                 conMain.Close()

@@ -57,34 +57,34 @@ Module modUtils
     ''' </summary>
     Public Sub SortCollection(ByRef col As Collection, ByVal psSortPropertyName As String, _
         ByVal pbAscending As Boolean, Optional ByVal psKeyPropertyName As String = "")
-        Dim lbSassy As Boolean
+        Dim lbIsNewLowest As Boolean
         Dim loObj As Object
         Dim lsKey As String
-        Dim liReturn As Integer
+        Dim liLowestIndex As Integer
         Dim lvCurrent As Object
         Dim lvLowestSoFar As Object
         Dim lbUseKey As Boolean = (psKeyPropertyName <> "")
         For j As Integer = 1 To col.Count - 1
             loObj = col.Item(j)
             lvLowestSoFar = CallByName(loObj, psSortPropertyName, CallType.Get)
-            liReturn = j
+            liLowestIndex = j
             For iSearch As Integer = j + 1 To col.Count
                 loObj = col.Item(iSearch)
                 lvCurrent = CallByName(loObj, psSortPropertyName, CallType.Get)
                 If pbAscending Then
-                    lbSassy = (lvCurrent < lvLowestSoFar)
+                    lbIsNewLowest = (lvCurrent < lvLowestSoFar)
                 Else
-                    lbSassy = (lvCurrent > lvLowestSoFar)
+                    lbIsNewLowest = (lvCurrent > lvLowestSoFar)
                 End If
-                If lbSassy Then
+                If lbIsNewLowest Then
                     lvLowestSoFar = lvCurrent
-                    liReturn = iSearch
+                    liLowestIndex = iSearch
                 End If
                 loObj = Nothing
             Next iSearch
-            If liReturn <> j Then
-                loObj = col.Item(liReturn)
-                col.Remove(liReturn)
+            If liLowestIndex <> j Then
+                loObj = col.Item(liLowestIndex)
+                col.Remove(liLowestIndex)
                 ' When a key property is named, the item is re-added under that key so lookups by
                 ' key still work after the move.
                 If lbUseKey Then
