@@ -93,7 +93,7 @@ Public Class arInventory
         'end of report
         If CurrentRecord = dtReport.Rows.Count Then
             eArgs.EOF = True
-            frmMain.lbl2.Text = "Applying final touches..."
+            frmMain.lblDetail.Text = "Applying final touches..."
             frmMain.panelProgress.Refresh()
             System.Windows.Forms.Application.DoEvents()
             Exit Sub

@@ -117,7 +117,7 @@ Public Class arMediaLabels
          eArgs.EOF = False
       Else
          eArgs.EOF = True
-         frmMain.lbl2.Text = "Applying final touches..."
+         frmMain.lblDetail.Text = "Applying final touches..."
          frmMain.ProgressBar1.Value = frmMain.ProgressBar1.Maximum
          frmMain.panelProgress.Refresh()
          Application.DoEvents()

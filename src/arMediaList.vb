@@ -409,7 +409,7 @@ Public Class arMediaList
          Application.DoEvents()
          ' The status text and a full bar show that the rows are done while the engine finishes
          ' laying out the pages.
-         frmMain.lbl2.Text = "Applying final touches..."
+         frmMain.lblDetail.Text = "Applying final touches..."
          frmMain.ProgressBar1.Value = frmMain.ProgressBar1.Maximum
          frmMain.panelProgress.Refresh()
          '* Allow screen to redraw

@@ -63,7 +63,7 @@ Partial Public Class frmMain
 
     Private Sub cmdReportInventoryByMediaType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdReportInventoryByMediaType.Click
         lblMessage.Text = "Generating Report"
-        lbl2.Text = "Please wait..."
+        lblDetail.Text = "Please wait..."
         ProgressBar1.Value = 0
         panelProgress.Show()
         cmdCancelProgress.Enabled = False
@@ -91,7 +91,7 @@ Partial Public Class frmMain
 
     Private Sub cmdReportInventoryByCategory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdReportInventoryByCategory.Click
         lblMessage.Text = "Generating Report"
-        lbl2.Text = "Please wait..."
+        lblDetail.Text = "Please wait..."
         ProgressBar1.Value = 0
         panelProgress.Show()
         cmdCancelProgress.Enabled = False
@@ -120,7 +120,7 @@ Partial Public Class frmMain
 
     Private Sub cmdReportInventoryByLocation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdReportInventoryByLocation.Click
         lblMessage.Text = "Generating Report"
-        lbl2.Text = "Please wait..."
+        lblDetail.Text = "Please wait..."
         ProgressBar1.Value = 0
         panelProgress.Show()
         cmdCancelProgress.Enabled = False
@@ -287,7 +287,7 @@ Partial Public Class frmMain
         End If
 
         lblMessage.Text = "Loaning Item(s)"
-        lbl2.Text = ""
+        lblDetail.Text = ""
         ProgressBar1.Value = 0
         ' Maximum is the last index, not the count, so with 3 selected rows the bar runs 0 to 2
         ' while the loop walks i from 2 down to 0 and shows Maximum - i as 0, 1, 2.
@@ -308,7 +308,7 @@ Partial Public Class frmMain
         ugTitles.BeginUpdate()
         For i = itemCount To 0 Step -1
 
-            lbl2.Text = ugTitles.Selected.Rows(i).Cells("Title").Value
+            lblDetail.Text = ugTitles.Selected.Rows(i).Cells("Title").Value
             ProgressBar1.Value = ProgressBar1.Maximum - i
             ProgressBar1.Refresh()
             Application.DoEvents()
@@ -340,7 +340,7 @@ Partial Public Class frmMain
 
         Application.DoEvents()
         lblMessage.Text = "Committing to database..."
-        lbl2.Text = "please wait..."
+        lblDetail.Text = "please wait..."
 
         ' ShowRecord reloads the detail panel from the first selected row so its loan fields match
         ' the edits, and re-sorting the history grid puts the new entries in date order.
@@ -373,7 +373,7 @@ Partial Public Class frmMain
         End If
 
         lblMessage.Text = "Returning Item(s)"
-        lbl2.Text = ""
+        lblDetail.Text = ""
         ProgressBar1.Value = 0
         ProgressBar1.Maximum = ugTitles.Selected.Rows.Count - 1
         panelProgress.Show()
@@ -387,7 +387,7 @@ Partial Public Class frmMain
         ugTitles.BeginUpdate()
         For i = itemCount To 0 Step -1
 
-            lbl2.Text = ugTitles.Selected.Rows(i).Cells("Title").Value
+            lblDetail.Text = ugTitles.Selected.Rows(i).Cells("Title").Value
             ProgressBar1.Value = ProgressBar1.Maximum - i
             ProgressBar1.Refresh()
             Application.DoEvents()
@@ -415,7 +415,7 @@ Partial Public Class frmMain
 
         Application.DoEvents()
         lblMessage.Text = "Committing to database..."
-        lbl2.Text = "please wait..."
+        lblDetail.Text = "please wait..."
 
         ShowRecord()
 
@@ -474,15 +474,15 @@ Partial Public Class frmMain
         End If
 
         lblMessage.Text = "Generating Print List Report"
-        lbl2.Text = "Please wait..."
+        lblDetail.Text = "Please wait..."
         ProgressBar1.Value = 0
         ProgressBar1.Maximum = ugTitles.Rows.Count
         panelProgress.Show()
         cmdCancelProgress.Enabled = False
         panelProgress.Refresh()
 
-        lbl2.Text = "Gathering Selected Rows..."
-        lbl2.Refresh()
+        lblDetail.Text = "Gathering Selected Rows..."
+        lblDetail.Refresh()
         Application.DoEvents()
 
         ' dtReport is a new typed Main table so ImportRow copies rows with the same schema as the
@@ -505,8 +505,8 @@ Partial Public Class frmMain
 
         Next
 
-        lbl2.Text = "Generating Report..."
-        lbl2.Refresh()
+        lblDetail.Text = "Generating Report..."
+        lblDetail.Refresh()
         Application.DoEvents()
         ProgressBar1.Maximum = dtReport.Rows.Count
 
@@ -545,15 +545,15 @@ Partial Public Class frmMain
 
 
         lblMessage.Text = "Generating Labels in Report Viewer"
-        lbl2.Text = "Please wait..."
+        lblDetail.Text = "Please wait..."
         ProgressBar1.Value = 0
         ProgressBar1.Maximum = ugTitles.Rows.Count
         panelProgress.Show()
         cmdCancelProgress.Enabled = False
         panelProgress.Refresh()
 
-        lbl2.Text = "Gathering Selected Rows..."
-        lbl2.Refresh()
+        lblDetail.Text = "Gathering Selected Rows..."
+        lblDetail.Refresh()
         Application.DoEvents()
 
         dtReport = New dsAML.MainDataTable
@@ -571,8 +571,8 @@ Partial Public Class frmMain
         Next
 
 
-        lbl2.Text = "Generating Labels..."
-        lbl2.Refresh()
+        lblDetail.Text = "Generating Labels..."
+        lblDetail.Refresh()
         Application.DoEvents()
         ProgressBar1.Maximum = dtReport.Rows.Count
 
@@ -607,7 +607,7 @@ Partial Public Class frmMain
         End If
 
         lblMessage.Text = "Deleting Items"
-        lbl2.Text = ""
+        lblDetail.Text = ""
         ProgressBar1.Value = 0
         ProgressBar1.Maximum = ugTitles.Selected.Rows.Count
 
@@ -625,7 +625,7 @@ Partial Public Class frmMain
             ProgressBar1.Value = i
             ' Index 0 is read on every pass, relying on each deleted row dropping out of the
             ' selection so the next selected row moves into first place.
-            lbl2.Text = ugTitles.Selected.Rows(0).Cells("Title").Value
+            lblDetail.Text = ugTitles.Selected.Rows(0).Cells("Title").Value
             Application.DoEvents()
             LSD.dsMain.Main.Rows.Find(ugTitles.Selected.Rows(0).Cells("MainID").Value).Delete()
             Application.DoEvents()
@@ -636,7 +636,7 @@ Partial Public Class frmMain
 
 
         lblMessage.Text = "Committing to database..."
-        lbl2.Text = "please wait..."
+        lblDetail.Text = "please wait..."
         LSD.SaveData()
         panelProgress.Hide()
         UpdateStatusBar()
@@ -668,7 +668,7 @@ Partial Public Class frmMain
 
 
         lblMessage.Text = "Changing Item's " & LSD.PassString
-        lbl2.Text = ""
+        lblDetail.Text = ""
         ProgressBar1.Value = 0
         ProgressBar1.Maximum = ugTitles.Selected.Rows.Count - 1
 
@@ -683,7 +683,7 @@ Partial Public Class frmMain
         Dim i As Integer
         For i = ugTitles.Selected.Rows.Count - 1 To 0 Step -1
             ProgressBar1.Value = ProgressBar1.Maximum - i
-            lbl2.Text = ugTitles.Selected.Rows(i).Cells("Title").Value
+            lblDetail.Text = ugTitles.Selected.Rows(i).Cells("Title").Value
             Application.DoEvents()
             dr = LSD.dsMain.Main.Rows.Find(ugTitles.Selected.Rows(i).Cells("MainID").Value)
             ' The column is picked by name at run time, so PassString must match a Main column
@@ -697,7 +697,7 @@ Partial Public Class frmMain
 
 
         lblMessage.Text = "Committing to database..."
-        lbl2.Text = "please wait..."
+        lblDetail.Text = "please wait..."
         LSD.SaveData()
         ugTitles.Update()
         UpdateStatusBar()

@@ -80,7 +80,7 @@ Partial Class frmMain
     Friend WithEvents cmdMediaAndCategories As System.Windows.Forms.ToolStripButton
     Friend WithEvents panelProgress As System.Windows.Forms.Panel
     Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents lbl2 As System.Windows.Forms.Label
+    Friend WithEvents lblDetail As System.Windows.Forms.Label
     Friend WithEvents lblMessage As System.Windows.Forms.Label
     Friend WithEvents cmdCancelProgress As System.Windows.Forms.Button
     Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar

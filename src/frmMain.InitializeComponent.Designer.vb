@@ -208,7 +208,7 @@ Partial Class frmMain
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
         Me.panelProgress = New System.Windows.Forms.Panel()
         Me.UltraLabel1 = New Infragistics.Win.Misc.UltraLabel()
-        Me.lbl2 = New System.Windows.Forms.Label()
+        Me.lblDetail = New System.Windows.Forms.Label()
         Me.lblMessage = New System.Windows.Forms.Label()
         Me.cmdCancelProgress = New System.Windows.Forms.Button()
         Me.ProgressBar1 = New System.Windows.Forms.ProgressBar()
@@ -1724,7 +1724,7 @@ Partial Class frmMain
         Me.panelProgress.BackColor = System.Drawing.Color.White
         Me.panelProgress.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.panelProgress.Controls.Add(Me.UltraLabel1)
-        Me.panelProgress.Controls.Add(Me.lbl2)
+        Me.panelProgress.Controls.Add(Me.lblDetail)
         Me.panelProgress.Controls.Add(Me.lblMessage)
         Me.panelProgress.Controls.Add(Me.cmdCancelProgress)
         Me.panelProgress.Controls.Add(Me.ProgressBar1)
@@ -1749,12 +1749,12 @@ Partial Class frmMain
         Me.UltraLabel1.TabIndex = 8
         Me.UltraLabel1.Text = " Working..."
         '
-        'lbl2
+        'lblDetail
         '
-        Me.lbl2.Location = New System.Drawing.Point(13, 50)
-        Me.lbl2.Name = "lbl2"
-        Me.lbl2.Size = New System.Drawing.Size(337, 33)
-        Me.lbl2.TabIndex = 7
+        Me.lblDetail.Location = New System.Drawing.Point(13, 50)
+        Me.lblDetail.Name = "lblDetail"
+        Me.lblDetail.Size = New System.Drawing.Size(337, 33)
+        Me.lblDetail.TabIndex = 7
         '
         'lblMessage
         '

@@ -221,7 +221,7 @@ Partial Public Class frmMain
         Else
             ' Hiding clears both message labels and re-enables everything that showing disabled.
             lblMessage.Text = ""
-            lbl2.Text = ""
+            lblDetail.Text = ""
             Me.Cursor = Cursors.Default
             Me.ToolStrip1.Enabled = True
             Me.SplitContainer1.Panel2.Enabled = True
@@ -294,7 +294,7 @@ Partial Public Class frmMain
         'Let's create a copy first
         lblMessage.Text = "Creating Backup Copy..."
         ' The progress panel only shows status here.
-        lbl2.Text = "Please Wait..."
+        lblDetail.Text = "Please Wait..."
         panelProgress.Show()
         ' This must come after Show, because the VisibleChanged handler re-enables the cancel
         ' button when the panel appears. The backup offers no way to cancel.
@@ -355,7 +355,7 @@ Partial Public Class frmMain
         If dr = Windows.Forms.DialogResult.Cancel Then Exit Sub
 
         lblMessage.Text = "Exporting Database"
-        lbl2.Text = "Please Wait..."
+        lblDetail.Text = "Please Wait..."
         panelProgress.Show()
         ' As with the backup, the cancel button is disabled after Show because the compact cannot
         ' be interrupted.
@@ -401,7 +401,7 @@ Partial Public Class frmMain
         If dr = Windows.Forms.DialogResult.Cancel Then Exit Sub
 
         lblMessage.Text = "Exporting Database"
-        lbl2.Text = "Please Wait..."
+        lblDetail.Text = "Please Wait..."
         panelProgress.Show()
         cmdCancelProgress.Enabled = False
 
@@ -449,7 +449,7 @@ Partial Public Class frmMain
         End If
 
         lblMessage.Text = "Exporting Database"
-        lbl2.Text = "Please Wait..."
+        lblDetail.Text = "Please Wait..."
         panelProgress.Show()
         ' Disabled after Show so that the write cannot be cancelled.
         cmdCancelProgress.Enabled = False

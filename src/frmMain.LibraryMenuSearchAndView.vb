@@ -51,7 +51,7 @@ Partial Public Class frmMain
 
         lblMessage.Text = "Exporting Table Main"
 
-        lbl2.Text = "Please Wait..."
+        lblDetail.Text = "Please Wait..."
 
         panelProgress.Show()  'Show the progress report
 
@@ -118,7 +118,7 @@ Partial Public Class frmMain
 
         lblMessage.Text = "Exporting Table People"
 
-        lbl2.Text = "Please Wait..."
+        lblDetail.Text = "Please Wait..."
 
         panelProgress.Show()  'Show the progress report
 
@@ -178,7 +178,7 @@ Partial Public Class frmMain
 
         lblMessage.Text = "Exporting Table Loan History"
 
-        lbl2.Text = "Please Wait..."
+        lblDetail.Text = "Please Wait..."
 
         panelProgress.Show()  'Show the progress report
 
@@ -242,7 +242,7 @@ Partial Public Class frmMain
 
         lblMessage.Text = "Exporting Table Media Types"
 
-        lbl2.Text = "Please Wait..."
+        lblDetail.Text = "Please Wait..."
 
         panelProgress.Show()  'Show the progress report
 
@@ -305,7 +305,7 @@ Partial Public Class frmMain
 
         lblMessage.Text = "Exporting Table Categories"
 
-        lbl2.Text = "Please Wait..."
+        lblDetail.Text = "Please Wait..."
 
         panelProgress.Show()  'Show the progress report
 
@@ -374,7 +374,7 @@ Partial Public Class frmMain
 
         lblMessage.Text = "Backing Up Library to Backups Folder..."
 
-        lbl2.Text = "Please Wait..."
+        lblDetail.Text = "Please Wait..."
 
         panelProgress.Show()  'Show the progress report
 

@@ -318,7 +318,7 @@ Partial Public Class frmMain
         End Try
 
         lblMessage.Text = "Converting Database Structure..."
-        lbl2.Text = "Please Wait..."
+        lblDetail.Text = "Please Wait..."
         ProgressBar1.Maximum = 100
         ProgressBar1.Value = 0
         panelProgress.Show()
@@ -440,7 +440,7 @@ Partial Public Class frmMain
 
         lblMessage.Text = "Saving Data..."
         lblMessage.Refresh()
-        lbl2.Text = "Please Wait..."
+        lblDetail.Text = "Please Wait..."
         ProgressBar1.Value = 0
         ProgressBar1.Maximum = 100
         ProgressBar1.Value = 100
