@@ -366,7 +366,7 @@ Partial Public Class frmMain
             Dim oJRO As JRO.JetEngine = New JRO.JetEngine
             ' The source is LSD.DatabaseFile, opened with its database password. The target is the
             ' chosen file. Engine Type 4 selects the Jet 3.x format for the new file.
-            oJRO.CompactDatabase("Provider=Microsoft.Jet.OLEDB.4.0;Jet OLEDB:Database Password=" & Chr(34) & "YOUR_DB_PASSWORD" & Chr(34) & ";Data Source=" & LSD.DatabaseFile, ";Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & SaveFileDialog1.FileName & ";Jet OLEDB:Engine Type=4")
+            oJRO.CompactDatabase("Provider=Microsoft.Jet.OLEDB.4.0;Jet OLEDB:Database Password=" & ControlChars.Quote & "YOUR_DB_PASSWORD" & ControlChars.Quote & ";Data Source=" & LSD.DatabaseFile, ";Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & SaveFileDialog1.FileName & ";Jet OLEDB:Engine Type=4")
         Catch ex As Exception
             ' A failure is reported with the engine's own error message.
             MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Error Exporting")
@@ -409,7 +409,7 @@ Partial Public Class frmMain
             'Use the JRO Jet engine to compact the db to the new format
             Dim oJRO As JRO.JetEngine = New JRO.JetEngine
             ' Engine Type 5 writes the new file in Jet 4.x format, which Access 2000 reads.
-            oJRO.CompactDatabase("Provider=Microsoft.Jet.OLEDB.4.0;Jet OLEDB:Database Password=" & Chr(34) & "YOUR_DB_PASSWORD" & Chr(34) & ";Data Source=" & LSD.DatabaseFile, ";Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & SaveFileDialog1.FileName & ";Jet OLEDB:Engine Type=5")
+            oJRO.CompactDatabase("Provider=Microsoft.Jet.OLEDB.4.0;Jet OLEDB:Database Password=" & ControlChars.Quote & "YOUR_DB_PASSWORD" & ControlChars.Quote & ";Data Source=" & LSD.DatabaseFile, ";Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & SaveFileDialog1.FileName & ";Jet OLEDB:Engine Type=5")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Error Exporting")
             panelProgress.Hide()
