@@ -1,12 +1,12 @@
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' Jobs 15, 16, 20 and 21: the media type and category lists, changing one field of the
-''' selected records, and the XML exports.
+''' The media type and category lists, changing one field of the selected records, and the XML
+''' exports.
 ''' </summary>
 Public Class CatalogTests
 
-    ''' <summary>Adds a record to the open library and saves it (set-up, not the job under test).</summary>
+    ''' <summary>Adds a record to the open library and saves it.</summary>
     Private Shared Sub AddRecord(ByVal title As String, ByVal catalogNumber As String, ByVal mediaType As String, ByVal category As String)
         LSD.dsMain.Main.AddMainRow(Now, title, "", category, mediaType, catalogNumber, Today, 1, 0, "", 0, "", "", DBNull.Value, DBNull.Value, 0, "")
         LSD.SaveData()

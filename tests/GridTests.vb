@@ -2,7 +2,7 @@ Imports Absolute_Media_Library.My
 Imports Absolute_Media_Library.modData
 
 ''' <summary>
-''' Search, the predefined searches, the grid's View menus and layout, and Select all (jobs 6 to 9).
+''' Search, the predefined searches, the grid's View menus and layout, and Select all.
 ''' </summary>
 Public Class GridTests
 

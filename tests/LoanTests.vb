@@ -3,7 +3,7 @@ Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' Loans and returns of selected items, by catalog number, the loan history tab and the
-''' borrowers (jobs 10 to 14).
+''' borrowers.
 ''' </summary>
 Public Class LoanTests
 

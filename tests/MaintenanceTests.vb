@@ -2,7 +2,7 @@ Imports Absolute_Media_Library.My
 
 ''' <summary>
 ''' Library maintenance: export to Access formats, compact, structure conversion and edit in
-''' Access (jobs 22 to 25), on a library with records, borrowers and loan history.
+''' Access, on a library with records, borrowers and loan history.
 ''' </summary>
 Public Class MaintenanceTests
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Opening a library, and adding, editing and deleting its records (jobs 2 to 5).
+''' Opening a library, and adding, editing and deleting its records.
 ''' </summary>
 Public Class RecordsTests
 

@@ -5,7 +5,7 @@ Imports Absolute_Media_Library.My
 
 ''' <summary>
 ''' Library properties and security, program settings, licence activation, about and help, and
-''' exit (jobs 26 to 30).
+''' exit.
 ''' </summary>
 Public Class SecurityTests
 
